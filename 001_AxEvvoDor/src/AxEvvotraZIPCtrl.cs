@@ -11,7 +11,7 @@ namespace AxEvvoDor
    [System.ComponentModel.DefaultEvent("Status")]
    [System.ComponentModel.DesignTimeVisible(true)]
    [System.Windows.Forms.AxHost.ClsidAttribute("{22208cae-22d3-11d5-94d9-98d9eac84c70}")]
-   public  class AxEvvotraZIPCtrl : System.Windows.Forms.AxHost
+   public  class AxEvvotraZIPCtrl : Stubs.AxHost
    {
 
       /// <summary>
@@ -26,7 +26,7 @@ namespace AxEvvoDor
       /// <summary>
       /// Kept so that DetachSink disconnects the same connection that CreateSink made.
       /// </summary>
-      private System.Windows.Forms.AxHost.ConnectionPointCookie cookie = null;
+      private Stubs.AxHost.ConnectionPointCookie cookie = null;
 
       /// <summary>
       /// These delegate fields back the public events and do not depend on ocx, so handlers can be
@@ -781,7 +781,7 @@ namespace AxEvvoDor
          // added to the seven events are never invoked by it.
          try {
 			eventMulticaster = new AxEvvotraZIPCtrlEventMulticaster(this);
-			cookie = new System.Windows.Forms.AxHost.ConnectionPointCookie(ocx, eventMulticaster, typeof(EvvoDor._IEvvotraZIPCtrlEvents));
+			cookie = new Stubs.AxHost.ConnectionPointCookie(ocx, eventMulticaster, typeof(EvvoDor._IEvvotraZIPCtrlEvents));
 		} catch (System.Exception) {
 		}
       }
@@ -874,6 +874,7 @@ namespace AxEvvoDor
    // **********************************************************
    //  Event:  Status
    // ************************************************************
+   public delegate void _IEvvotraZIPCtrlEvents_StatusEventHandler(object sender, _IEvvotraZIPCtrlEvents_StatusEvent e);
    public class _IEvvotraZIPCtrlEvents_StatusEvent
    {
       /// <summary>
@@ -894,6 +895,7 @@ namespace AxEvvoDor
    // **********************************************************
    //  Event:  DataIn
    // ************************************************************
+   public delegate void _IEvvotraZIPCtrlEvents_DataInEventHandler(object sender, _IEvvotraZIPCtrlEvents_DataInEvent e);
    public class _IEvvotraZIPCtrlEvents_DataInEvent
    {
       public string filename;
@@ -923,6 +925,7 @@ namespace AxEvvoDor
    // **********************************************************
    //  Event:  OverallStatus
    // ************************************************************
+   public delegate void _IEvvotraZIPCtrlEvents_OverallStatusEventHandler(object sender, _IEvvotraZIPCtrlEvents_OverallStatusEvent e);
    public class _IEvvotraZIPCtrlEvents_OverallStatusEvent
    {
       /// <summary>
@@ -936,6 +939,78 @@ namespace AxEvvoDor
       {
          this.filename = filename;
          this.progress = progress;
+         this.cancel = cancel;
+      }
+   }
+   // **********************************************************
+   //  Event:  ZipPreprocessFile
+   // ************************************************************
+   public delegate void _IEvvotraZIPCtrlEvents_ZipPreprocessFileEventHandler(object sender, _IEvvotraZIPCtrlEvents_ZipPreprocessFileEvent e);
+   public class _IEvvotraZIPCtrlEvents_ZipPreprocessFileEvent
+   {
+      public string filename;
+      public System.DateTime fileDate;
+      public int fileAttrib;
+      public string fileComment;
+      public int cancel;
+      public _IEvvotraZIPCtrlEvents_ZipPreprocessFileEvent(string filename, System.DateTime fileDate, int fileAttrib, string fileComment, int cancel)
+      {
+         this.filename = filename;
+         this.fileDate = fileDate;
+         this.fileAttrib = fileAttrib;
+         this.fileComment = fileComment;
+         this.cancel = cancel;
+      }
+   }
+   // **********************************************************
+   //  Event:  UnzipPreprocessFile
+   // ************************************************************
+   public delegate void _IEvvotraZIPCtrlEvents_UnzipPreprocessFileEventHandler(object sender, _IEvvotraZIPCtrlEvents_UnzipPreprocessFileEvent e);
+   public class _IEvvotraZIPCtrlEvents_UnzipPreprocessFileEvent
+   {
+      public string filename;
+      public System.DateTime fileDate;
+      public int fileAttrib;
+      public int cancel;
+      public _IEvvotraZIPCtrlEvents_UnzipPreprocessFileEvent(string filename, System.DateTime fileDate, int fileAttrib, int cancel)
+      {
+         this.filename = filename;
+         this.fileDate = fileDate;
+         this.fileAttrib = fileAttrib;
+         this.cancel = cancel;
+      }
+   }
+   // **********************************************************
+   //  Event:  GetData
+   // ************************************************************
+   public delegate void _IEvvotraZIPCtrlEvents_GetDataEventHandler(object sender, _IEvvotraZIPCtrlEvents_GetDataEvent e);
+   public class _IEvvotraZIPCtrlEvents_GetDataEvent
+   {
+      public string filename;
+      public object dataToCompress;
+      public int endOfData;
+      public _IEvvotraZIPCtrlEvents_GetDataEvent(string filename, object dataToCompress, int endOfData)
+      {
+         this.filename = filename;
+         this.dataToCompress = dataToCompress;
+         this.endOfData = endOfData;
+      }
+   }
+   // **********************************************************
+   //  Event:  ChangeDisk
+   // ************************************************************
+   public delegate void _IEvvotraZIPCtrlEvents_ChangeDiskEventHandler(object sender, _IEvvotraZIPCtrlEvents_ChangeDiskEvent e);
+   public class _IEvvotraZIPCtrlEvents_ChangeDiskEvent
+   {
+      public string drive;
+      public int diskNo;
+      public int reason;
+      public int cancel;
+      public _IEvvotraZIPCtrlEvents_ChangeDiskEvent(string drive, int diskNo, int reason, int cancel)
+      {
+         this.drive = drive;
+         this.diskNo = diskNo;
+         this.reason = reason;
          this.cancel = cancel;
       }
    }

@@ -16,6 +16,10 @@ namespace ecGraphOcx
 	{
 		// For mapping interface Methods
 
+		[DispId(1073938451)]
+		public virtual extern bool SuppressRaisingEvents { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+		[DispId(1073938452)]
+		public virtual extern bool AxisMarksInFront { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
 		[MethodImpl(MethodImplOptions.InternalCall), DispId(1610809473)]
 		public virtual extern void GetAxisRange([In, Out] ref double a1, [In, Out] ref double a2);
 		/// <summary>
@@ -86,6 +90,14 @@ namespace ecGraphOcx
 		public virtual extern void GetAxisNames([In, Out] ref System.Array AxisNames, [In, Out] ref short NumAxes);
 		[MethodImpl(MethodImplOptions.InternalCall), DispId(1610809506)]
 		public virtual extern void GetDataSetNames([In, Out] ref System.Array DataSetNames, [In, Out] ref short NumDataSets);
+		[DispId(1745027200)]
+		public virtual extern short GraphIndex { [MethodImpl(MethodImplOptions.InternalCall)] get; }
+		[DispId(1745027199)]
+		public virtual extern string Version { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.BStr)] get; }
+		[DispId(1745027198)]
+		public virtual extern object xAxisIndex { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Struct)] get; }
+		[DispId(1745027197)]
+		public virtual extern object yAxisIndex { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Struct)] get; }
 		/// <summary>
 		/// Each property is exposed as a get_/set_ pair that shares one DispId. SpecialName lets
 		/// the pair act as a property. The pair's DispIds must stay identical and must not collide
@@ -633,5 +645,23 @@ namespace ecGraphOcx
 		public virtual extern void RefreshGraphs([In, Out] ref short WhichIndex, [In, Out] ref bool LegndOnPic1);
 		[MethodImpl(MethodImplOptions.InternalCall), DispId(1610809563)]
 		public virtual extern void Reset();
+		[method: MethodImpl(MethodImplOptions.InternalCall)]
+		public virtual extern event __ecGraph_ClickEventHandler Click;
+		[method: MethodImpl(MethodImplOptions.InternalCall)]
+		public virtual extern event __ecGraph_DblClickEventHandler DblClick;
+		[method: MethodImpl(MethodImplOptions.InternalCall)]
+		public virtual extern event __ecGraph_MouseMoveEventHandler MouseMove;
+		[method: MethodImpl(MethodImplOptions.InternalCall)]
+		public virtual extern event __ecGraph_KeyPressEventHandler KeyPress;
+		[method: MethodImpl(MethodImplOptions.InternalCall)]
+		public virtual extern event __ecGraph_NewGraphInFrontEventHandler NewGraphInFront;
+		[method: MethodImpl(MethodImplOptions.InternalCall)]
+		public virtual extern event __ecGraph_GraphScaleChangedEventHandler GraphScaleChanged;
+		[method: MethodImpl(MethodImplOptions.InternalCall)]
+		public virtual extern event __ecGraph_GraphPositionChangedEventHandler GraphPositionChanged;
+		[method: MethodImpl(MethodImplOptions.InternalCall)]
+		public virtual extern event __ecGraph_LegendPositionChangedEventHandler LegendPositionChanged;
+		[method: MethodImpl(MethodImplOptions.InternalCall)]
+		public virtual extern event __ecGraph_ErrorMsgEventHandler ErrorMsg;
 	}
 }

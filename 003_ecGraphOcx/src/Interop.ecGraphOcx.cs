@@ -714,9 +714,9 @@ namespace ecGraphOcx
         
         public void Dispose()
         {
-            // Runs Finalize directly, then SuppressFinalize stops the garbage collector from
+            // Runs Cleanup directly, then SuppressFinalize stops the garbage collector from
             // running it a second time.
-            this.Finalize();
+            this.Cleanup();
             System.GC.SuppressFinalize(this);
         }
     }
@@ -776,6 +776,29 @@ namespace ecGraphOcx
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
         [PreserveSig()]
         void ErrorMsg([Out(), In(), MarshalAs(UnmanagedType.BStr)] ref string Source, [Out(), In(), MarshalAs(UnmanagedType.BStr)] ref string Description);
+    }
+
+    [ComImport()]
+    [Guid("323FC8C8-0506-4E27-ABED-0F3D6F50EDE3")]
+    [CoClass(typeof(ecGraphClass))]
+    public interface ecGraph : _ecGraph, __ecGraph_Event
+    {
+    }
+
+    [ComEventInterface(typeof(__ecGraph), typeof(__ecGraph_EventProvider))]
+    [ComVisible(false)]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
+    public interface __ecGraph_Event
+    {
+        event __ecGraph_ClickEventHandler Click;
+        event __ecGraph_DblClickEventHandler DblClick;
+        event __ecGraph_MouseMoveEventHandler MouseMove;
+        event __ecGraph_KeyPressEventHandler KeyPress;
+        event __ecGraph_NewGraphInFrontEventHandler NewGraphInFront;
+        event __ecGraph_GraphScaleChangedEventHandler GraphScaleChanged;
+        event __ecGraph_GraphPositionChangedEventHandler GraphPositionChanged;
+        event __ecGraph_LegendPositionChangedEventHandler LegendPositionChanged;
+        event __ecGraph_ErrorMsgEventHandler ErrorMsg;
     }
 
     /// <summary>

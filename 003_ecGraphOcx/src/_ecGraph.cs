@@ -16,6 +16,10 @@ namespace ecGraphOcx
     [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _ecGraph
     {
+        [DispId(0x40030013)]
+        bool SuppressRaisingEvents { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+        [DispId(0x40030014)]
+        bool AxisMarksInFront { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
         /// <summary>
         /// Nearly every parameter in this interface is passed as [In, Out] ref, so the control may
         /// write back into any argument, even ones that look like inputs. Callers should pass local
@@ -192,6 +196,14 @@ namespace ecGraphOcx
         [DispId(0x600300a2)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         void GetDataSetNames([In, Out] ref Array DataSetNames, [In, Out] ref short NumDataSets);
+        [DispId(0x68030080)]
+        short GraphIndex { [MethodImpl(MethodImplOptions.InternalCall)] get; }
+        [DispId(0x6803007f)]
+        string Version { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.BStr)] get; }
+        [DispId(0x6803007e)]
+        object xAxisIndex { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Struct)] get; }
+        [DispId(0x6803007d)]
+        object yAxisIndex { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Struct)] get; }
         /// <summary>
         /// Property accessors use DispIds in the 0x6803xxxx range, while methods use 0x6003xxxx.
         /// Each get/set pair shares one DispId, and the SpecialName attribute keeps them as

@@ -12,7 +12,7 @@ namespace AxecGraphOcx {
     [System.ComponentModel.DefaultEvent("ClickEvent")]
     [System.Windows.Forms.AxHost.ClsidAttribute("{cf906079-727a-4a8c-b532-a34d875aa99e}")]
     [System.ComponentModel.DesignTimeVisible(true)]
-    public class AxecGraph : System.Windows.Forms.AxHost {
+    public class AxecGraph : Stubs.AxHost {
         
         /// <summary>
         /// Set only by AttachInterfaces. If the cast there fails, this field stays null and every
@@ -30,7 +30,7 @@ namespace AxecGraphOcx {
         /// Holds the connection-point link between the control and the multicaster. DetachSink uses
         /// it to unhook the events.
         /// </summary>
-        private System.Windows.Forms.AxHost.ConnectionPointCookie cookie;
+        private Stubs.AxHost.ConnectionPointCookie cookie;
         
         /// <summary>
         /// One backing delegate per event. The add and remove accessors update these fields with a
@@ -423,7 +423,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphHeight", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.GraphHeight));
+            float retVal =  ((float)(this.ocx.get_GraphHeight()));
             return retVal;
         }
         
@@ -431,7 +431,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BorderLeft", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.BorderLeft));
+            float retVal =  ((float)(this.ocx.get_BorderLeft()));
             return retVal;
         }
         
@@ -439,7 +439,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BorderRight", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.BorderRight));
+            float retVal =  ((float)(this.ocx.get_BorderRight()));
             return retVal;
         }
         
@@ -447,7 +447,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BorderTop", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.BorderTop));
+            float retVal =  ((float)(this.ocx.get_BorderTop()));
             return retVal;
         }
         
@@ -455,7 +455,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BorderBottom", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.BorderBottom));
+            float retVal =  ((float)(this.ocx.get_BorderBottom()));
             return retVal;
         }
         
@@ -709,7 +709,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataTextY", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            double retVal =  ((double)(this.ocx.DataTextY));
+            double retVal =  ((double)(this.ocx.get_DataTextY()));
             return retVal;
         }
         
@@ -717,7 +717,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataTextOri", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            byte retVal =  ((byte)(this.ocx.DataTextOri));
+            byte retVal =  ((byte)(this.ocx.get_DataTextOri()));
             return retVal;
         }
         
@@ -725,7 +725,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataTextFont", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string retVal =  ((string)(this.ocx.DataTextFont));
+            string retVal =  ((string)(this.ocx.get_DataTextFont()));
             return retVal;
         }
         
@@ -733,7 +733,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataTextColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.DataTextColor));
+            int retVal =  ((int)(this.ocx.get_DataTextColor()));
             return retVal;
         }
         
@@ -741,7 +741,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataTextAngle", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.DataTextAngle));
+            short retVal =  ((short)(this.ocx.get_DataTextAngle()));
             return retVal;
         }
         
@@ -749,7 +749,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataTextPercent", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.DataTextPercent));
+            bool retVal =  ((bool)(this.ocx.get_DataTextPercent()));
             return retVal;
         }
         
@@ -757,7 +757,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PlotLeftMargin", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.PlotLeftMargin));
+            float retVal =  ((float)(this.ocx.get_PlotLeftMargin()));
             return retVal;
         }
         
@@ -765,7 +765,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PlotBottomMargin", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.PlotBottomMargin));
+            float retVal =  ((float)(this.ocx.get_PlotBottomMargin()));
             return retVal;
         }
         
@@ -773,7 +773,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PlotTopMargin", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.PlotTopMargin));
+            float retVal =  ((float)(this.ocx.get_PlotTopMargin()));
             return retVal;
         }
         
@@ -781,7 +781,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PlotRightMargin", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.PlotRightMargin));
+            float retVal =  ((float)(this.ocx.get_PlotRightMargin()));
             return retVal;
         }
         
@@ -789,7 +789,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphWholePage", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.GraphWholePage));
+            bool retVal =  ((bool)(this.ocx.get_GraphWholePage()));
             return retVal;
         }
         
@@ -797,7 +797,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphLeft", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.GraphLeft));
+            float retVal =  ((float)(this.ocx.get_GraphLeft()));
             return retVal;
         }
         
@@ -805,7 +805,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphTop", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.GraphTop));
+            float retVal =  ((float)(this.ocx.get_GraphTop()));
             return retVal;
         }
         
@@ -813,7 +813,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphWidth", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.GraphWidth));
+            float retVal =  ((float)(this.ocx.get_GraphWidth()));
             return retVal;
         }
         
@@ -821,7 +821,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_MathFuncX1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            double retVal =  ((double)(this.ocx.MathFuncX1));
+            double retVal =  ((double)(this.ocx.get_MathFuncX1()));
             return retVal;
         }
         
@@ -829,7 +829,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_MathFuncX2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            double retVal =  ((double)(this.ocx.MathFuncX2));
+            double retVal =  ((double)(this.ocx.get_MathFuncX2()));
             return retVal;
         }
         
@@ -837,7 +837,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BarShadowColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.BarShadowColor));
+            int retVal =  ((int)(this.ocx.get_BarShadowColor()));
             return retVal;
         }
         
@@ -845,7 +845,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BarShadow", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.BarShadow));
+            bool retVal =  ((bool)(this.ocx.get_BarShadow()));
             return retVal;
         }
         
@@ -853,7 +853,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BarHoriz", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.BarHoriz));
+            bool retVal =  ((bool)(this.ocx.get_BarHoriz()));
             return retVal;
         }
         
@@ -861,7 +861,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_Bar3D", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.Bar3D));
+            bool retVal =  ((bool)(this.ocx.get_Bar3D()));
             return retVal;
         }
         
@@ -869,7 +869,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BarStacked", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.BarStacked));
+            bool retVal =  ((bool)(this.ocx.get_BarStacked()));
             return retVal;
         }
         
@@ -877,7 +877,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BarBase", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.BarBase));
+            bool retVal =  ((bool)(this.ocx.get_BarBase()));
             return retVal;
         }
         
@@ -885,7 +885,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BarBaseValue", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            double retVal =  ((double)(this.ocx.BarBaseValue));
+            double retVal =  ((double)(this.ocx.get_BarBaseValue()));
             return retVal;
         }
         
@@ -893,7 +893,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BarOffset", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.BarOffset));
+            float retVal =  ((float)(this.ocx.get_BarOffset()));
             return retVal;
         }
         
@@ -901,7 +901,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_ShowErrorBar", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.ShowErrorBar));
+            bool retVal =  ((bool)(this.ocx.get_ShowErrorBar()));
             return retVal;
         }
         
@@ -909,7 +909,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_ErrorBarColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.ErrorBarColor));
+            int retVal =  ((int)(this.ocx.get_ErrorBarColor()));
             return retVal;
         }
         
@@ -917,7 +917,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataText", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string retVal =  ((string)(this.ocx.DataText));
+            string retVal =  ((string)(this.ocx.get_DataText()));
             return retVal;
         }
         
@@ -925,7 +925,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataTextX", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            double retVal =  ((double)(this.ocx.DataTextX));
+            double retVal =  ((double)(this.ocx.get_DataTextX()));
             return retVal;
         }
         
@@ -933,7 +933,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PageTransparent", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.PageTransparent));
+            int retVal =  ((int)(this.ocx.get_PageTransparent()));
             return retVal;
         }
         
@@ -941,7 +941,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataLegend", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string retVal =  ((string)(this.ocx.DataLegend));
+            string retVal =  ((string)(this.ocx.get_DataLegend()));
             return retVal;
         }
         
@@ -949,7 +949,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataInLegendTable", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.DataInLegendTable));
+            bool retVal =  ((bool)(this.ocx.get_DataInLegendTable()));
             return retVal;
         }
         
@@ -957,7 +957,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataSymbol", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.DataSymbol));
+            short retVal =  ((short)(this.ocx.get_DataSymbol()));
             return retVal;
         }
         
@@ -965,7 +965,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataSymbolSize", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.DataSymbolSize));
+            float retVal =  ((float)(this.ocx.get_DataSymbolSize()));
             return retVal;
         }
         
@@ -973,7 +973,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataSymbolColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.DataSymbolColor));
+            int retVal =  ((int)(this.ocx.get_DataSymbolColor()));
             return retVal;
         }
         
@@ -981,7 +981,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataSymbolEdgeColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.DataSymbolEdgeColor));
+            int retVal =  ((int)(this.ocx.get_DataSymbolEdgeColor()));
             return retVal;
         }
         
@@ -989,7 +989,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataSymbolEdgeThickness", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            byte retVal =  ((byte)(this.ocx.DataSymbolEdgeThickness));
+            byte retVal =  ((byte)(this.ocx.get_DataSymbolEdgeThickness()));
             return retVal;
         }
         
@@ -997,7 +997,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataLineStyle", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.DataLineStyle));
+            short retVal =  ((short)(this.ocx.get_DataLineStyle()));
             return retVal;
         }
         
@@ -1005,7 +1005,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataLineColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.DataLineColor));
+            int retVal =  ((int)(this.ocx.get_DataLineColor()));
             return retVal;
         }
         
@@ -1013,7 +1013,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataLineThickness", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            byte retVal =  ((byte)(this.ocx.DataLineThickness));
+            byte retVal =  ((byte)(this.ocx.get_DataLineThickness()));
             return retVal;
         }
         
@@ -1021,7 +1021,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataTransparent", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.DataTransparent));
+            bool retVal =  ((bool)(this.ocx.get_DataTransparent()));
             return retVal;
         }
         
@@ -1029,7 +1029,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataHide", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.DataHide));
+            bool retVal =  ((bool)(this.ocx.get_DataHide()));
             return retVal;
         }
         
@@ -1037,7 +1037,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_MathFunc", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string retVal =  ((string)(this.ocx.MathFunc));
+            string retVal =  ((string)(this.ocx.get_MathFunc()));
             return retVal;
         }
         
@@ -1045,7 +1045,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BorderTransparent", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.BorderTransparent));
+            int retVal =  ((int)(this.ocx.get_BorderTransparent()));
             return retVal;
         }
         
@@ -1053,7 +1053,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PlotAreaColor1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.PlotAreaColor1));
+            int retVal =  ((int)(this.ocx.get_PlotAreaColor1()));
             return retVal;
         }
         
@@ -1061,7 +1061,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PlotAreaColor2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.PlotAreaColor2));
+            int retVal =  ((int)(this.ocx.get_PlotAreaColor2()));
             return retVal;
         }
         
@@ -1069,7 +1069,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PlotAreaGradient", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.PlotAreaGradient));
+            short retVal =  ((short)(this.ocx.get_PlotAreaGradient()));
             return retVal;
         }
         
@@ -1077,7 +1077,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PlotAreaGShift", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.PlotAreaGShift));
+            float retVal =  ((float)(this.ocx.get_PlotAreaGShift()));
             return retVal;
         }
         
@@ -1085,7 +1085,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PlotAreaGStyle", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.PlotAreaGStyle));
+            float retVal =  ((float)(this.ocx.get_PlotAreaGStyle()));
             return retVal;
         }
         
@@ -1093,7 +1093,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PlotAreaTransparent", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.PlotAreaTransparent));
+            int retVal =  ((int)(this.ocx.get_PlotAreaTransparent()));
             return retVal;
         }
         
@@ -1101,7 +1101,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PageColor1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.PageColor1));
+            int retVal =  ((int)(this.ocx.get_PageColor1()));
             return retVal;
         }
         
@@ -1109,7 +1109,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PageColor2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.PageColor2));
+            int retVal =  ((int)(this.ocx.get_PageColor2()));
             return retVal;
         }
         
@@ -1117,7 +1117,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PageGradient", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.PageGradient));
+            short retVal =  ((short)(this.ocx.get_PageGradient()));
             return retVal;
         }
         
@@ -1125,7 +1125,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PageGShift", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.PageGShift));
+            float retVal =  ((float)(this.ocx.get_PageGShift()));
             return retVal;
         }
         
@@ -1133,7 +1133,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PageGStyle", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.PageGStyle));
+            float retVal =  ((float)(this.ocx.get_PageGStyle()));
             return retVal;
         }
         
@@ -1141,7 +1141,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PageEdgeColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.PageEdgeColor));
+            int retVal =  ((int)(this.ocx.get_PageEdgeColor()));
             return retVal;
         }
         
@@ -1149,7 +1149,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PageEdgeThickness", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.PageEdgeThickness));
+            short retVal =  ((short)(this.ocx.get_PageEdgeThickness()));
             return retVal;
         }
         
@@ -1157,7 +1157,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphAllowZoom", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.GraphAllowZoom));
+            bool retVal =  ((bool)(this.ocx.get_GraphAllowZoom()));
             return retVal;
         }
         
@@ -1165,7 +1165,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphShowXY", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.GraphShowXY));
+            bool retVal =  ((bool)(this.ocx.get_GraphShowXY()));
             return retVal;
         }
         
@@ -1173,7 +1173,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphAllowDragging", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.GraphAllowDragging));
+            bool retVal =  ((bool)(this.ocx.get_GraphAllowDragging()));
             return retVal;
         }
         
@@ -1181,7 +1181,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphTitleColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.GraphTitleColor));
+            int retVal =  ((int)(this.ocx.get_GraphTitleColor()));
             return retVal;
         }
         
@@ -1189,7 +1189,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphTitleFont", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string retVal =  ((string)(this.ocx.GraphTitleFont));
+            string retVal =  ((string)(this.ocx.get_GraphTitleFont()));
             return retVal;
         }
         
@@ -1197,7 +1197,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphTitleVShift", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.GraphTitleVShift));
+            float retVal =  ((float)(this.ocx.get_GraphTitleVShift()));
             return retVal;
         }
         
@@ -1205,7 +1205,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphTitleHShift", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.GraphTitleHShift));
+            float retVal =  ((float)(this.ocx.get_GraphTitleHShift()));
             return retVal;
         }
         
@@ -1213,7 +1213,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BorderColor1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.BorderColor1));
+            int retVal =  ((int)(this.ocx.get_BorderColor1()));
             return retVal;
         }
         
@@ -1221,7 +1221,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BorderColor2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.BorderColor2));
+            int retVal =  ((int)(this.ocx.get_BorderColor2()));
             return retVal;
         }
         
@@ -1229,7 +1229,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BorderGradient", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.BorderGradient));
+            short retVal =  ((short)(this.ocx.get_BorderGradient()));
             return retVal;
         }
         
@@ -1237,7 +1237,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BorderGShift", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.BorderGShift));
+            float retVal =  ((float)(this.ocx.get_BorderGShift()));
             return retVal;
         }
         
@@ -1245,7 +1245,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BorderGStyle", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.BorderGStyle));
+            float retVal =  ((float)(this.ocx.get_BorderGStyle()));
             return retVal;
         }
         
@@ -1253,7 +1253,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BorderEdgeColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.BorderEdgeColor));
+            int retVal =  ((int)(this.ocx.get_BorderEdgeColor()));
             return retVal;
         }
         
@@ -1261,7 +1261,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BorderEdgeThickness", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.BorderEdgeThickness));
+            short retVal =  ((short)(this.ocx.get_BorderEdgeThickness()));
             return retVal;
         }
         
@@ -1269,7 +1269,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendFontColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.LegendFontColor));
+            int retVal =  ((int)(this.ocx.get_LegendFontColor()));
             return retVal;
         }
         
@@ -1277,7 +1277,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendFont", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string retVal =  ((string)(this.ocx.LegendFont));
+            string retVal =  ((string)(this.ocx.get_LegendFont()));
             return retVal;
         }
         
@@ -1285,7 +1285,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendTableColor1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.LegendTableColor1));
+            int retVal =  ((int)(this.ocx.get_LegendTableColor1()));
             return retVal;
         }
         
@@ -1293,7 +1293,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendTableColor2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.LegendTableColor2));
+            int retVal =  ((int)(this.ocx.get_LegendTableColor2()));
             return retVal;
         }
         
@@ -1301,7 +1301,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendGradient", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.LegendGradient));
+            short retVal =  ((short)(this.ocx.get_LegendGradient()));
             return retVal;
         }
         
@@ -1309,7 +1309,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendGshift", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.LegendGshift));
+            float retVal =  ((float)(this.ocx.get_LegendGshift()));
             return retVal;
         }
         
@@ -1317,7 +1317,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendGStyle", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.LegendGStyle));
+            float retVal =  ((float)(this.ocx.get_LegendGStyle()));
             return retVal;
         }
         
@@ -1325,7 +1325,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendEdgeColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.LegendEdgeColor));
+            int retVal =  ((int)(this.ocx.get_LegendEdgeColor()));
             return retVal;
         }
         
@@ -1333,7 +1333,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendEdgeThickness", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.LegendEdgeThickness));
+            int retVal =  ((int)(this.ocx.get_LegendEdgeThickness()));
             return retVal;
         }
         
@@ -1341,7 +1341,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendTransparent", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.LegendTransparent));
+            int retVal =  ((int)(this.ocx.get_LegendTransparent()));
             return retVal;
         }
         
@@ -1349,7 +1349,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendTableLeft", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.LegendTableLeft));
+            float retVal =  ((float)(this.ocx.get_LegendTableLeft()));
             return retVal;
         }
         
@@ -1357,7 +1357,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendTableTop", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.LegendTableTop));
+            float retVal =  ((float)(this.ocx.get_LegendTableTop()));
             return retVal;
         }
         
@@ -1365,7 +1365,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphInclude", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.GraphInclude));
+            bool retVal =  ((bool)(this.ocx.get_GraphInclude()));
             return retVal;
         }
         
@@ -1373,7 +1373,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphShowTitle", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.GraphShowTitle));
+            bool retVal =  ((bool)(this.ocx.get_GraphShowTitle()));
             return retVal;
         }
         
@@ -1381,7 +1381,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisHide", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.AxisHide));
+            bool retVal =  ((bool)(this.ocx.get_AxisHide()));
             return retVal;
         }
         
@@ -1389,7 +1389,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisValue1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            double retVal =  ((double)(this.ocx.AxisValue1));
+            double retVal =  ((double)(this.ocx.get_AxisValue1()));
             return retVal;
         }
         
@@ -1397,7 +1397,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisValue2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            double retVal =  ((double)(this.ocx.AxisValue2));
+            double retVal =  ((double)(this.ocx.get_AxisValue2()));
             return retVal;
         }
         
@@ -1405,7 +1405,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisScale", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            byte retVal =  ((byte)(this.ocx.AxisScale));
+            byte retVal =  ((byte)(this.ocx.get_AxisScale()));
             return retVal;
         }
         
@@ -1413,7 +1413,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisLog", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.AxisLog));
+            bool retVal =  ((bool)(this.ocx.get_AxisLog()));
             return retVal;
         }
         
@@ -1421,7 +1421,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisReverse", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.AxisReverse));
+            bool retVal =  ((bool)(this.ocx.get_AxisReverse()));
             return retVal;
         }
         
@@ -1429,7 +1429,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisTextLabels", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string retVal =  ((string)(this.ocx.AxisTextLabels));
+            string retVal =  ((string)(this.ocx.get_AxisTextLabels()));
             return retVal;
         }
         
@@ -1437,7 +1437,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisMajorDivs", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.AxisMajorDivs));
+            short retVal =  ((short)(this.ocx.get_AxisMajorDivs()));
             return retVal;
         }
         
@@ -1445,7 +1445,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisMinorDivs", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.AxisMinorDivs));
+            short retVal =  ((short)(this.ocx.get_AxisMinorDivs()));
             return retVal;
         }
         
@@ -1453,7 +1453,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisDP", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.AxisDP));
+            short retVal =  ((short)(this.ocx.get_AxisDP()));
             return retVal;
         }
         
@@ -1461,7 +1461,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendShow", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.LegendShow));
+            bool retVal =  ((bool)(this.ocx.get_LegendShow()));
             return retVal;
         }
         
@@ -1469,7 +1469,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendInFront", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.LegendInFront));
+            bool retVal =  ((bool)(this.ocx.get_LegendInFront()));
             return retVal;
         }
         
@@ -1477,7 +1477,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendDragging", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.LegendDragging));
+            bool retVal =  ((bool)(this.ocx.get_LegendDragging()));
             return retVal;
         }
         
@@ -1485,7 +1485,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_ShowDataID", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.ShowDataID));
+            bool retVal =  ((bool)(this.ocx.get_ShowDataID()));
             return retVal;
         }
         
@@ -1493,7 +1493,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisMajGridColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.AxisMajGridColor));
+            int retVal =  ((int)(this.ocx.get_AxisMajGridColor()));
             return retVal;
         }
         
@@ -1501,7 +1501,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisMinGridColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.AxisMinGridColor));
+            int retVal =  ((int)(this.ocx.get_AxisMinGridColor()));
             return retVal;
         }
         
@@ -1509,7 +1509,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.AxisColor));
+            int retVal =  ((int)(this.ocx.get_AxisColor()));
             return retVal;
         }
         
@@ -1517,7 +1517,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisThickness", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            byte retVal =  ((byte)(this.ocx.AxisThickness));
+            byte retVal =  ((byte)(this.ocx.get_AxisThickness()));
             return retVal;
         }
         
@@ -1525,7 +1525,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisLabelFont", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string retVal =  ((string)(this.ocx.AxisLabelFont));
+            string retVal =  ((string)(this.ocx.get_AxisLabelFont()));
             return retVal;
         }
         
@@ -1533,7 +1533,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisLabelColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.AxisLabelColor));
+            int retVal =  ((int)(this.ocx.get_AxisLabelColor()));
             return retVal;
         }
         
@@ -1541,7 +1541,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisLabelsHoriz", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.AxisLabelsHoriz));
+            short retVal =  ((short)(this.ocx.get_AxisLabelsHoriz()));
             return retVal;
         }
         
@@ -1549,7 +1549,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisLabelShift", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.AxisLabelShift));
+            float retVal =  ((float)(this.ocx.get_AxisLabelShift()));
             return retVal;
         }
         
@@ -1557,7 +1557,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisShowLabels", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.AxisShowLabels));
+            bool retVal =  ((bool)(this.ocx.get_AxisShowLabels()));
             return retVal;
         }
         
@@ -1565,7 +1565,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisTitleFont", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string retVal =  ((string)(this.ocx.AxisTitleFont));
+            string retVal =  ((string)(this.ocx.get_AxisTitleFont()));
             return retVal;
         }
         
@@ -1573,7 +1573,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisTitleColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.AxisTitleColor));
+            int retVal =  ((int)(this.ocx.get_AxisTitleColor()));
             return retVal;
         }
         
@@ -1581,7 +1581,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisTitleShift", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.AxisTitleShift));
+            float retVal =  ((float)(this.ocx.get_AxisTitleShift()));
             return retVal;
         }
         
@@ -1589,7 +1589,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisShowTitle", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.AxisShowTitle));
+            bool retVal =  ((bool)(this.ocx.get_AxisShowTitle()));
             return retVal;
         }
         
@@ -1597,7 +1597,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisFarSide", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.AxisFarSide));
+            bool retVal =  ((bool)(this.ocx.get_AxisFarSide()));
             return retVal;
         }
         
@@ -1725,7 +1725,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisTitle", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            object retVal =  ((object)(this.ocx.AxisTitle));
+            object retVal =  ((object)(this.ocx.get_AxisTitle()));
             return retVal;
         }
         
@@ -1733,7 +1733,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisGridMajor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.AxisGridMajor));
+            bool retVal =  ((bool)(this.ocx.get_AxisGridMajor()));
             return retVal;
         }
         
@@ -1741,7 +1741,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisGridMinor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.AxisGridMinor));
+            bool retVal =  ((bool)(this.ocx.get_AxisGridMinor()));
             return retVal;
         }
         
@@ -1749,7 +1749,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisTickLength", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.AxisTickLength));
+            float retVal =  ((float)(this.ocx.get_AxisTickLength()));
             return retVal;
         }
         
@@ -1757,7 +1757,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisTicksBothEnds", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.AxisTicksBothEnds));
+            bool retVal =  ((bool)(this.ocx.get_AxisTicksBothEnds()));
             return retVal;
         }
         
@@ -1765,7 +1765,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisTicksInside", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.AxisTicksInside));
+            bool retVal =  ((bool)(this.ocx.get_AxisTicksInside()));
             return retVal;
         }
         
@@ -1773,7 +1773,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisTicksOutside", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.AxisTicksOutside));
+            bool retVal =  ((bool)(this.ocx.get_AxisTicksOutside()));
             return retVal;
         }
         
@@ -1781,7 +1781,7 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisTickThickness", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            byte retVal =  ((byte)(this.ocx.AxisTickThickness));
+            byte retVal =  ((byte)(this.ocx.get_AxisTickThickness()));
             return retVal;
         }
         
@@ -2261,7 +2261,7 @@ namespace AxecGraphOcx {
                 this.eventMulticaster = new AxecGraphEventMulticaster(this);
                 // The last argument must be the control's event interface. Connecting any other
                 // interface would not deliver these events.
-                this.cookie = new System.Windows.Forms.AxHost.ConnectionPointCookie(this.ocx, this.eventMulticaster, typeof(ecGraphOcx.__ecGraph));
+                this.cookie = new Stubs.AxHost.ConnectionPointCookie(this.ocx, this.eventMulticaster, typeof(ecGraphOcx.__ecGraph));
             }
             catch (System.Exception ) {
             }

@@ -155,6 +155,17 @@ namespace EvvoDor {
     [TypeLibType(TypeLibTypeFlags.FCanCreate)]
     public class EvvotraZIPCtrlClass : IEvvotraZIPCtrl, EvvotraZIPCtrl, _IEvvotraZIPCtrlEvents_Event {
         
+        [DispId(1)]
+        public virtual extern string Password { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.BStr)] get; [MethodImpl(MethodImplOptions.InternalCall)] [param: MarshalAs(UnmanagedType.BStr)] set; }
+        [DispId(2)]
+        public virtual extern string BasePath { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.BStr)] get; [MethodImpl(MethodImplOptions.InternalCall)] [param: MarshalAs(UnmanagedType.BStr)] set; }
+        [DispId(3)]
+        public virtual extern int CompressionLevel { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+        [DispId(4)]
+        public virtual extern int ProcessSubfolders { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+        [DispId(5)]
+        public virtual extern int PreservePaths { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+
         /// <summary>
         ///The Close method close ZIP
         ///</summary>
@@ -162,6 +173,15 @@ namespace EvvoDor {
         [DispId(6)]
         public virtual extern void Close();
         
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        [SpecialName]
+        [DispId(7)]
+        [return: MarshalAs(UnmanagedType.BStr)]
+        public virtual extern string get_Filename(int rec);
+
+        [DispId(8)]
+        public virtual extern string GlobalComment { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.BStr)] get; }
+
         /// <summary>
         ///The TestFile method test file
         ///</summary>
@@ -184,6 +204,9 @@ namespace EvvoDor {
         [DispId(11)]
         public virtual extern void ExtractToMemory(int index);
         
+        [DispId(12)]
+        public virtual extern double FileCount { [MethodImpl(MethodImplOptions.InternalCall)] get; }
+
         /// <summary>
         ///FileSize property
         ///</summary>
@@ -274,6 +297,15 @@ namespace EvvoDor {
         [DispId(24)]
         public virtual extern void AddFileFromMemory([MarshalAs(UnmanagedType.BStr)] string Filename, int FileSize, System.DateTime FileDate, int FileAttrib, [MarshalAs(UnmanagedType.BStr)] ref string FileComment);
         
+        [DispId(25)]
+        public virtual extern int LastError { [MethodImpl(MethodImplOptions.InternalCall)] get; }
+        [DispId(26)]
+        public virtual extern int VolumeSize { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+        [DispId(27)]
+        public virtual extern int FilesProcessed { [MethodImpl(MethodImplOptions.InternalCall)] get; }
+        [DispId(28)]
+        public virtual extern string Version { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.BStr)] get; }
+
         /// <summary>
         ///SetFileComment method sets comment text for the file
         ///</summary>
@@ -310,6 +342,9 @@ namespace EvvoDor {
         [DispId(34)]
         public virtual extern void ExtractToMemoryArray(int index);
         
+        [DispId(35)]
+        public virtual extern int ExclusiveMode { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+
         /// <summary>
         ///The IsFullVersion method returns level of protection
         ///</summary>
@@ -324,6 +359,9 @@ namespace EvvoDor {
         [DispId(37)]
         public virtual extern void GzCopy([MarshalAs(UnmanagedType.BStr)] string SrcFile, [MarshalAs(UnmanagedType.BStr)] string DestFile);
         
+        [DispId(38)]
+        public virtual extern int OverwriteFiles { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+
         /// <summary>
         ///SavedFilename property
         ///</summary>
@@ -340,5 +378,16 @@ namespace EvvoDor {
         [SpecialName]
         [DispId(40)]
         public virtual extern double get_SavedFileSize(int index);
+
+        [DispId(41)]
+        public virtual extern enumEncMethod EncryptionMethod { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+
+        public virtual extern event _IEvvotraZIPCtrlEvents_StatusEventHandler Status;
+        public virtual extern event _IEvvotraZIPCtrlEvents_DataInEventHandler DataIn;
+        public virtual extern event _IEvvotraZIPCtrlEvents_OverallStatusEventHandler OverallStatus;
+        public virtual extern event _IEvvotraZIPCtrlEvents_ZipPreprocessFileEventHandler ZipPreprocessFile;
+        public virtual extern event _IEvvotraZIPCtrlEvents_UnzipPreprocessFileEventHandler UnzipPreprocessFile;
+        public virtual extern event _IEvvotraZIPCtrlEvents_GetDataEventHandler GetData;
+        public virtual extern event _IEvvotraZIPCtrlEvents_ChangeDiskEventHandler ChangeDisk;
     }
 }

@@ -14,9 +14,28 @@ namespace EvvoDor
 	[TypeLibType(4160)]
 	public interface IEvvotraZIPCtrl
 	{
+		[DispId(1)]
+		string Password { [return: MarshalAs(UnmanagedType.BStr)] get; [param: MarshalAs(UnmanagedType.BStr)] set; }
+		[DispId(2)]
+		string BasePath { [return: MarshalAs(UnmanagedType.BStr)] get; [param: MarshalAs(UnmanagedType.BStr)] set; }
+		[DispId(3)]
+		int CompressionLevel { get; set; }
+		[DispId(4)]
+		int ProcessSubfolders { get; set; }
+		[DispId(5)]
+		int PreservePaths { get; set; }
+
 		// MemberDispId: 6
 		[DispId(6)]
 		void Close();
+
+		[DispId(7)]
+		[return: MarshalAs(UnmanagedType.BStr)]
+		string get_Filename(
+			int rec);
+
+		[DispId(8)]
+		string GlobalComment { [return: MarshalAs(UnmanagedType.BStr)] get; }
 
 		/// <param name="index">[In]</param>
 		// MemberDispId: 9
@@ -38,6 +57,9 @@ namespace EvvoDor
 		[DispId(11)]
 		void ExtractToMemory(
 			int index);
+		
+		[DispId(12)]
+		double FileCount { get; }
 		
 		/// <summary>
 		/// Property <c>FileSize</c> of Interface <c>IEvvotraZIPCtrl</c>.
@@ -163,6 +185,15 @@ namespace EvvoDor
 			[MarshalAs(UnmanagedType.BStr)] [In, Out]
 			ref string FileComment);
 		
+		[DispId(25)]
+		int LastError { get; }
+		[DispId(26)]
+		int VolumeSize { get; set; }
+		[DispId(27)]
+		int FilesProcessed { get; }
+		[DispId(28)]
+		string Version { [return: MarshalAs(UnmanagedType.BStr)] get; }
+		
 		/// <param name="rec">[In] long rec</param>
 		/// <param name="CommentText">[In] BSTR CommentText</param>
 		// MemberDispId: 29
@@ -207,6 +238,9 @@ namespace EvvoDor
 		void ExtractToMemoryArray(
 			int index);
 		
+		[DispId(35)]
+		int ExclusiveMode { get; set; }
+		
 		/// <returns>[Retval,Out] long*</returns>
 		// MemberDispId: 36
 		[DispId(36)]
@@ -221,6 +255,9 @@ namespace EvvoDor
 			string SrcFile, 
 			[MarshalAs(UnmanagedType.BStr)] [In]
 			string DestFile);
+
+		[DispId(38)]
+		int OverwriteFiles { get; set; }
 
 		/// <summary>
 		/// Property <c>SavedFilename</c> of Interface <c>IEvvotraZIPCtrl</c>.
@@ -242,6 +279,15 @@ namespace EvvoDor
 		[DispId(40)]
 		double get_SavedFileSize(
 			int index);
+
+		[DispId(41)]
+		enumEncMethod EncryptionMethod { get; set; }
+	}
+	[ComImport]
+	[Guid("22208CAD-22D3-11d5-94D9-98D9EAC84C70")]
+	[CoClass(typeof(EvvotraZIPCtrlClass))]
+	public interface EvvotraZIPCtrl : IEvvotraZIPCtrl, _IEvvotraZIPCtrlEvents_Event
+	{
 	}
 	/// <summary>
 	/// The parameter order and types must match ChangeDisk (DispId 7) on _IEvvotraZIPCtrlEvents
@@ -446,6 +492,19 @@ namespace EvvoDor
 			int DiskNo, 
 			int Reason, 
 			ref int Cancel);
+	}
+	[ComEventInterface(typeof(_IEvvotraZIPCtrlEvents), typeof(_IEvvotraZIPCtrlEvents_EventProvider))]
+	[TypeLibType(16)]
+	[ComVisible(false)]
+	public interface _IEvvotraZIPCtrlEvents_Event
+	{
+		event _IEvvotraZIPCtrlEvents_StatusEventHandler Status;
+		event _IEvvotraZIPCtrlEvents_DataInEventHandler DataIn;
+		event _IEvvotraZIPCtrlEvents_OverallStatusEventHandler OverallStatus;
+		event _IEvvotraZIPCtrlEvents_ZipPreprocessFileEventHandler ZipPreprocessFile;
+		event _IEvvotraZIPCtrlEvents_UnzipPreprocessFileEventHandler UnzipPreprocessFile;
+		event _IEvvotraZIPCtrlEvents_GetDataEventHandler GetData;
+		event _IEvvotraZIPCtrlEvents_ChangeDiskEventHandler ChangeDisk;
 	}
 	/// <summary>
 	/// This enum repeats enumEncMethod member for member, with the same names and values. A change

@@ -400,17 +400,42 @@ namespace EvvoDor
         #region IDisposable Member
 
         /// <summary>
-        /// Calls this class's Finalize method directly, then suppresses runtime finalization of the
+        /// Runs the finaliser's Cleanup directly, then suppresses runtime finalization of the
         /// object.
         /// </summary>
         public void Dispose()
         {
-            Finalize();
+            Cleanup();
             GC.SuppressFinalize(this);
         }
 
         #endregion IDisposable member
     }
 
+    internal sealed partial class _IEvvotraZIPCtrlEvents_EventProvider
+    {
+        ~_IEvvotraZIPCtrlEvents_EventProvider()
+        {
+            Cleanup();
+        }
 
+        private void Cleanup()
+        {
+            lock (this)
+            {
+                try
+                {
+                    if (m_ConnectionPoint == null) return;
+                    foreach (_IEvvotraZIPCtrlEvents_SinkHelper sink in m_aEventSinkHelpers)
+                        m_ConnectionPoint.Unadvise(sink.m_dwCookie);
+                    System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                    m_ConnectionPoint = null;
+                    m_aEventSinkHelpers = null;
+                }
+                catch (Exception)
+                {
+                }
+            }
+        }
+    }
 }

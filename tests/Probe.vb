@@ -1,0 +1,25 @@
+''' <summary>
+''' "Tests.exe probe PROGRAM.exe" runs PROGRAM in this process, from the folder Tests.exe was copied
+''' to, so a test can start it as a child process: each message box it shows is written to the
+''' console as "MessageBox caption: text" and answered with PROBE_ANSWER (Yes, No, ...; default OK).
+''' </summary>
+Module Probe
+
+    Sub Main(ByVal args() As String)
+        Dim program = Reflection.Assembly.LoadFrom(args(1))
+        Dim watch As New Timer With {.Interval = 100}
+        AddHandler watch.Tick, AddressOf Answer_Message_Boxes
+        watch.Start()
+        program.EntryPoint.Invoke(Nothing, If(program.EntryPoint.GetParameters().Length = 0, Nothing, New Object() {New String() {}}))
+    End Sub
+
+    Private Sub Answer_Message_Boxes(ByVal sender As Object, ByVal e As EventArgs)
+        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+            Dim text = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)
+            Console.WriteLine("MessageBox " & box.Text & ": " & text)
+            Dim answer = Environment.GetEnvironmentVariable("PROBE_ANSWER")
+            box.DialogResult = [Enum].Parse(GetType(DialogResult), If(answer, "OK"))
+        Next
+    End Sub
+
+End Module
