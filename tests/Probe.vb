@@ -2,10 +2,15 @@
 ''' "Tests.exe probe PROGRAM.exe" runs PROGRAM in this process, from the folder Tests.exe was copied
 ''' to, so a test can start it as a child process: each message box it shows is written to the
 ''' console as "MessageBox caption: text" and answered with PROBE_ANSWER (Yes, No, ...; default OK).
+''' Started with no arguments, as a program that another one starts, it writes started.txt in its working directory.
 ''' </summary>
 Module Probe
 
     Sub Main(ByVal args() As String)
+        If args.Length = 0 Then
+            File.WriteAllText("started.txt", "")
+            Exit Sub
+        End If
         Dim program = Reflection.Assembly.LoadFrom(args(1))
         Dim watch As New Timer With {.Interval = 100}
         AddHandler watch.Tick, AddressOf Answer_Message_Boxes

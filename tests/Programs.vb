@@ -14,17 +14,42 @@ Public Class Programs
     End Function
 
     ''' <summary>Runs PROGRAM through the probe in FOLDER until it ends; returns what it wrote.</summary>
-    Public Shared Function Run(ByVal folder As String, ByVal program As String, Optional ByVal answer As String = "OK", Optional ByVal seconds As Integer = 60) As String
+    Public Shared Function Run(ByVal folder As String, ByVal program As String, Optional ByVal answer As String = "OK",
+                               Optional ByVal seconds As Integer = 60, Optional ByVal http_proxy As String = "") As String
         Dim start As New ProcessStartInfo("mono", "Tests.exe probe " & program) With {
             .WorkingDirectory = folder, .UseShellExecute = False, .RedirectStandardOutput = True}
         start.EnvironmentVariables("MONO_IOMAP") = "all"
         start.EnvironmentVariables("PROBE_ANSWER") = answer
+        start.EnvironmentVariables("http_proxy") = http_proxy
         Using child = Process.Start(start)
             Dim output = child.StandardOutput.ReadToEndAsync()
             If Not child.WaitForExit(seconds * 1000) Then child.Kill()
             child.WaitForExit()
             Return output.Result
         End Using
+    End Function
+
+    ''' <summary>A free port on this machine.</summary>
+    Public Shared Function Free_Port() As Integer
+        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        listener.Start()
+        Free_Port = CType(listener.LocalEndpoint, Net.IPEndPoint).Port
+        listener.Stop()
+    End Function
+
+    ''' <summary>Starts a stand-in server of stubs/ (a Python script) and waits until it listens on PORT.</summary>
+    Public Shared Function Start_Server(ByVal script As String, ByVal arguments As String, ByVal port As Integer) As Process
+        Dim stubs = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs")
+        Start_Server = Process.Start(New ProcessStartInfo("python3", Path.Combine(stubs, script) & " " & arguments) With {.UseShellExecute = False})
+        For i = 1 To 100
+            Try
+                Using client As New Net.Sockets.TcpClient("127.0.0.1", port)
+                    Exit Function
+                End Using
+            Catch ex As Net.Sockets.SocketException
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
     End Function
 
 End Class
