@@ -3,6 +3,7 @@
 ''' to, so a test can start it as a child process: each message box it shows is written to the
 ''' console as "MessageBox caption: text" and answered with PROBE_ANSWER (Yes, No, ...; default OK).
 ''' Started with no arguments, as a program that another one starts, it writes started.txt in its working directory.
+''' "Tests.exe run CLASS TEST" runs one test's body there (Programs.In_Child) and ends with "passed" or the failure.
 ''' </summary>
 Module Probe
 
@@ -10,6 +11,16 @@ Module Probe
         If args.Length = 0 Then
             File.WriteAllText("started.txt", "")
             Exit Sub
+        End If
+        If args(0) = "run" Then
+            Try
+                Dim test = Type.GetType(args(1))
+                test.GetMethod(args(2)).Invoke(Activator.CreateInstance(test), Nothing)
+                Console.WriteLine("passed")
+            Catch ex As Reflection.TargetInvocationException
+                Console.WriteLine(ex.InnerException.ToString())
+            End Try
+            End
         End If
         Dim program = Reflection.Assembly.LoadFrom(args(1))
         Dim watch As New Timer With {.Interval = 100}

@@ -15,18 +15,40 @@ Public Class Programs
 
     ''' <summary>Runs PROGRAM through the probe in FOLDER until it ends; returns what it wrote.</summary>
     Public Shared Function Run(ByVal folder As String, ByVal program As String, Optional ByVal answer As String = "OK",
-                               Optional ByVal seconds As Integer = 60, Optional ByVal http_proxy As String = "") As String
-        Dim start As New ProcessStartInfo("mono", "Tests.exe probe " & program) With {
+                               Optional ByVal seconds As Integer = 60, Optional ByVal http_proxy As String = "",
+                               Optional ByVal arguments As String = Nothing) As String
+        Dim start As New ProcessStartInfo("mono", "Tests.exe " & If(arguments, "probe " & program)) With {
             .WorkingDirectory = folder, .UseShellExecute = False, .RedirectStandardOutput = True}
         start.EnvironmentVariables("MONO_IOMAP") = "all"
+        start.EnvironmentVariables("LANG") = "it_IT.UTF-8"
         start.EnvironmentVariables("PROBE_ANSWER") = answer
         start.EnvironmentVariables("http_proxy") = http_proxy
+        start.EnvironmentVariables("TEST_CHILD") = "1"
         Using child = Process.Start(start)
             Dim output = child.StandardOutput.ReadToEndAsync()
             If Not child.WaitForExit(seconds * 1000) Then child.Kill()
             child.WaitForExit()
             Return output.Result
         End Using
+    End Function
+
+    ''' <summary>
+    ''' In the test host, runs the calling test of TESTS again in a child process, from a new folder,
+    ''' so that Application.StartupPath is that folder as it is for Omb.exe, and returns what it
+    ''' wrote ("passed" last when the test's body ran through); in that child it returns Nothing and
+    ''' the test's body runs.
+    ''' </summary>
+    Public Shared Function In_Child(ByVal tests As Object, Optional ByVal answer As String = "OK", <Runtime.CompilerServices.CallerMemberName> Optional ByVal test As String = "") As String
+        If Environment.GetEnvironmentVariable("TEST_CHILD") IsNot Nothing Then Return Nothing
+        Return Run(New_Folder(), "", answer, 120, "", "run " & tests.GetType().FullName & " " & test)
+    End Function
+
+    ''' <summary>In the test host, runs the calling test in a child and checks that its body ran
+    ''' through, then True; in the child, False.</summary>
+    Public Shared Function Passed_In_Child(ByVal tests As Object, <Runtime.CompilerServices.CallerMemberName> Optional ByVal test As String = "") As Boolean
+        Dim output = In_Child(tests, test:=test)
+        If output IsNot Nothing Then Assert.True(output.TrimEnd().EndsWith("passed"), output)
+        Return output IsNot Nothing
     End Function
 
     ''' <summary>A free port on this machine.</summary>

@@ -304,7 +304,7 @@ Partial Public Class F_Base
 
         If Int(x) > Nothing And Int(x) <= UBound(X_GRAF_DIFFOI) Then
             Graf_DiffOI.SelectYaxis()
-            AxisValore = Graf_DiffOI.AxisValue2
+            AxisValore = Graf_DiffOI.get_AxisValue2()
 
             ' Points below -AxisValue2 are read as the sum series, drawn shifted down by twice
             ' that value. With AxisValue2 = 1000, y = -1500 shows a sum of 500, and y = -200 shows

@@ -4,7 +4,7 @@ Public Class F_Login
 
     RELASE = "2.02"
     PORTA_SERVER = 3100
-    IP_SERVER = "203.0.113.10"
+    IP_SERVER = My.Settings.IP_SERVER
     PSW_DOWNLOAD = "PSW_DOWNLOAD_PLACEHOLDER"
     CD_ARCHIVI = "Archivi"
 

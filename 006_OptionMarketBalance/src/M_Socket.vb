@@ -68,14 +68,14 @@ Module M_Socket
 
             If ClientSocket.Connected Then
 
-                If .Lbl_LedConn.BackColor = Color.Chartreuse Then
-                    .Lbl_LedConn.BackColor = Color.GreenYellow
+                If .Lbl_LedConn.BackColor = System.Drawing.Color.Chartreuse Then
+                    .Lbl_LedConn.BackColor = System.Drawing.Color.GreenYellow
                 Else
-                    .Lbl_LedConn.BackColor = Color.Chartreuse
+                    .Lbl_LedConn.BackColor = System.Drawing.Color.Chartreuse
                 End If
 
             Else
-                .Lbl_LedConn.BackColor = Color.Red
+                .Lbl_LedConn.BackColor = System.Drawing.Color.Red
 
             End If
 
@@ -133,7 +133,7 @@ Module M_Socket
             RISP = ""
             ServerStream = ClientSocket.GetStream()
             Dim CODICE(10024) As Byte
-            Dim NUM_BYTE As Integer = ClientSocket.ReceiveBufferSize
+            Dim NUM_BYTE As Integer = Math.Min(ClientSocket.ReceiveBufferSize, CODICE.Length)
             ServerStream.Read(CODICE, 0, NUM_BYTE)   ' LEGGE PACCHETTO DATI
             Dim RISP_b As String = System.Text.Encoding.ASCII.GetString(CODICE)
             RISP = RISP & RISP_b
@@ -210,7 +210,7 @@ Module M_Socket
                 Case "COMM20"
                     RISP_a = Split(RISP, "*")
                     If F_Msg.Visible = True Then
-                        For N As Integer = 0 To 30
+                        For N As Integer = 1 To 30
                             If MSG_SERVER(N) = "" Then
                                 MSG_SERVER(N) = RISP_a(1)
                                 Exit For
