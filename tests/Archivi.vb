@@ -26,8 +26,9 @@ Public Class Archivi
         Return String.Join(";", campi) & ";"
     End Function
 
-    Public Shared Sub Scrivi(ByVal sottostante As String)
-        Dim cartella = Path.Combine(Application.StartupPath, "Archivi")
+    ''' <summary>Writes the archives of SOTTOSTANTE into CARTELLA, the Archivi folder unless given.</summary>
+    Public Shared Sub Scrivi(ByVal sottostante As String, Optional ByVal cartella As String = Nothing)
+        cartella = If(cartella, Path.Combine(Application.StartupPath, "Archivi"))
         Directory.CreateDirectory(cartella)
         Dim nomi = {sottostante & "_Opz_18_12_26.txt", sottostante & "_Opz_15_01_27.txt", sottostante & "_Opz_19_02_27.txt", sottostante & "_Opz_Tutte_00.txt"}
         File.WriteAllLines(Path.Combine(cartella, sottostante & "_Scad.txt"), nomi.Select(Function(nome) nome & "|"))

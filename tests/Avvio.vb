@@ -17,6 +17,12 @@ Public Class Avvio
         End Get
     End Property
 
+    Public Shared ReadOnly Property Msg As F_Msg
+        Get
+            Return Global.OptionMarketBalance.My.MyProject.Forms.F_Msg
+        End Get
+    End Property
+
     Public Shared Sub Esegui()
         Archivi.Scrivi("FtseMib")
         Login.Show()

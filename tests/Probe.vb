@@ -1,9 +1,10 @@
 ''' <summary>
 ''' "Tests.exe probe PROGRAM.exe" runs PROGRAM in this process, from the folder Tests.exe was copied
-''' to, so a test can start it as a child process: each message box it shows is written to the
-''' console as "MessageBox caption: text" and answered with PROBE_ANSWER (Yes, No, ...; default OK).
-''' Started with no arguments, as a program that another one starts, it writes started.txt in its working directory.
-''' "Tests.exe run CLASS TEST" runs one test's body there (Programs.In_Child) and ends with "passed" or the failure.
+''' to, so a test can start it as a child process; "Tests.exe run CLASS TEST" runs one test's body
+''' there (Programs.In_Child) and ends with "passed" or the failure. Each message box shown is
+''' written to the console as "MessageBox caption: text" and answered with PROBE_ANSWER (Yes, No,
+''' ...; default OK). Started with no arguments, as a program that another one starts, it writes
+''' started.txt in its working directory.
 ''' </summary>
 Module Probe
 
@@ -12,6 +13,10 @@ Module Probe
             File.WriteAllText("started.txt", "")
             Exit Sub
         End If
+        Console.OutputEncoding = Text.Encoding.UTF8
+        Dim watch As New Timer With {.Interval = 100}
+        AddHandler watch.Tick, AddressOf Answer_Message_Boxes
+        watch.Start()
         If args(0) = "run" Then
             Try
                 Dim test = Type.GetType(args(1))
@@ -23,9 +28,6 @@ Module Probe
             End
         End If
         Dim program = Reflection.Assembly.LoadFrom(args(1))
-        Dim watch As New Timer With {.Interval = 100}
-        AddHandler watch.Tick, AddressOf Answer_Message_Boxes
-        watch.Start()
         program.EntryPoint.Invoke(Nothing, If(program.EntryPoint.GetParameters().Length = 0, Nothing, New Object() {New String() {}}))
     End Sub
 

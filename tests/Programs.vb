@@ -6,7 +6,8 @@ Public Class Programs
     ''' <summary>A new folder holding the programs and their parts, with Tests.exe beside them.</summary>
     Public Shared Function New_Folder() As String
         Dim folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(folder)
+        ' with the Archivi folder that the build makes beside Omb.exe
+        Directory.CreateDirectory(Path.Combine(folder, "Archivi"))
         For Each file In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory).Where(Function(f) f.EndsWith(".exe") Or f.EndsWith(".dll"))
             IO.File.Copy(file, Path.Combine(folder, Path.GetFileName(file)))
         Next
@@ -18,7 +19,8 @@ Public Class Programs
                                Optional ByVal seconds As Integer = 60, Optional ByVal http_proxy As String = "",
                                Optional ByVal arguments As String = Nothing) As String
         Dim start As New ProcessStartInfo("mono", "Tests.exe " & If(arguments, "probe " & program)) With {
-            .WorkingDirectory = folder, .UseShellExecute = False, .RedirectStandardOutput = True}
+            .WorkingDirectory = folder, .UseShellExecute = False, .RedirectStandardOutput = True,
+            .StandardOutputEncoding = Text.Encoding.UTF8}
         start.EnvironmentVariables("MONO_IOMAP") = "all"
         start.EnvironmentVariables("LANG") = "it_IT.UTF-8"
         start.EnvironmentVariables("PROBE_ANSWER") = answer
@@ -36,11 +38,12 @@ Public Class Programs
     ''' In the test host, runs the calling test of TESTS again in a child process, from a new folder,
     ''' so that Application.StartupPath is that folder as it is for Omb.exe, and returns what it
     ''' wrote ("passed" last when the test's body ran through); in that child it returns Nothing and
-    ''' the test's body runs.
+    ''' the test's body runs. FOLDER, a folder of New_Folder's, may be given.
     ''' </summary>
-    Public Shared Function In_Child(ByVal tests As Object, Optional ByVal answer As String = "OK", <Runtime.CompilerServices.CallerMemberName> Optional ByVal test As String = "") As String
+    Public Shared Function In_Child(ByVal tests As Object, Optional ByVal answer As String = "OK", Optional ByVal folder As String = Nothing,
+                                    <Runtime.CompilerServices.CallerMemberName> Optional ByVal test As String = "") As String
         If Environment.GetEnvironmentVariable("TEST_CHILD") IsNot Nothing Then Return Nothing
-        Return Run(New_Folder(), "", answer, 120, "", "run " & tests.GetType().FullName & " " & test)
+        Return Run(If(folder, New_Folder()), "", answer, 120, "", "run " & tests.GetType().FullName & " " & test)
     End Function
 
     ''' <summary>In the test host, runs the calling test in a child and checks that its body ran
@@ -59,10 +62,10 @@ Public Class Programs
         listener.Stop()
     End Function
 
-    ''' <summary>Starts a stand-in server of stubs/ (a Python script) and waits until it listens on PORT.</summary>
-    Public Shared Function Start_Server(ByVal script As String, ByVal arguments As String, ByVal port As Integer) As Process
-        Dim stubs = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs")
-        Start_Server = Process.Start(New ProcessStartInfo("python3", Path.Combine(stubs, script) & " " & arguments) With {.UseShellExecute = False})
+    ''' <summary>Starts Debian's python3 with ARGUMENTS (a stand-in server of stubs/, or the FTP
+    ''' server of python3-pyftpdlib) and waits until it listens on PORT.</summary>
+    Public Shared Function Start_Server(ByVal arguments As String, ByVal port As Integer) As Process
+        Start_Server = Process.Start(New ProcessStartInfo("/usr/bin/python3", arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         For i = 1 To 100
             Try
                 Using client As New Net.Sockets.TcpClient("127.0.0.1", port)
@@ -72,6 +75,11 @@ Public Class Programs
                 Threading.Thread.Sleep(100)
             End Try
         Next
+    End Function
+
+    ''' <summary>The path of a stand-in of stubs/.</summary>
+    Public Shared Function Stub(ByVal name As String) As String
+        Return Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", name))
     End Function
 
 End Class

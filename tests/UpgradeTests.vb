@@ -24,7 +24,7 @@ Public Class UpgradeTests
         ZipFile.CreateFromDirectory(Path.Combine(served, "content"), Path.Combine(served, "upd.zip"))
         File.WriteAllLines(Path.Combine(folder, "path.txt"), {folder, zip_name, "Riavvio.exe"})
         Dim port = Programs.Free_Port()
-        Using host = Programs.Start_Server("update_host.py", served & " " & port, port)
+        Using host = Programs.Start_Server(Programs.Stub("update_host.py") & " " & served & " " & port, port)
             Run_Update = Programs.Run(folder, "Upgrade.exe", http_proxy:="http://127.0.0.1:" & port & "/")
             host.Kill()
         End Using
