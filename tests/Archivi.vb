@@ -34,7 +34,10 @@ Public Class Archivi
         File.WriteAllLines(Path.Combine(cartella, sottostante & "_Scad.txt"), nomi.Select(Function(nome) nome & "|"))
         For n = 1 To 4
             Dim righe As New List(Of String) From {"31000;0;500"}
-            For d = 1 To GIORNI
+            ' the newest day runs over three lines marked with "@", as long days do
+            Dim riga = Riga_Giorno(n, 1)
+            righe.AddRange({riga.Substring(0, 40) & "@", "@" & riga.Substring(40, 60) & "@", "@" & riga.Substring(100)})
+            For d = 2 To GIORNI
                 righe.Add(Riga_Giorno(n, d))
             Next
             File.WriteAllLines(Path.Combine(cartella, nomi(n - 1)), righe)
