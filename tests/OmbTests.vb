@@ -147,7 +147,7 @@ Public Class OmbTests
     Public Sub Closing_The_Window_Closes_The_Connection_And_Ends_The_Program()
         Dim output = Programs.In_Child(Me)
         If output IsNot Nothing Then
-            Assert.Equal("", output.Trim())
+            Assert.Equal("closed", output.Trim())
             Return
         End If
         Dim server As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
@@ -155,6 +155,11 @@ Public Class OmbTests
         Avvio.Esegui()
         IP_SERVER = "127.0.0.1" : PORTA_SERVER = CType(server.LocalEndpoint, Net.IPEndPoint).Port
         Connessione_ClientSock()
+        Dim peer = server.AcceptTcpClient()
+        Dim login(99) As Byte
+        peer.GetStream().Read(login, 0, login.Length)
+        ' after the window's own FormClosing, before its FormClosed ends the program
+        AddHandler Avvio.Base.FormClosing, Sub() If peer.Client.Poll(1000000, Net.Sockets.SelectMode.SelectRead) AndAlso peer.Available = 0 Then Console.WriteLine("closed")
         ' the designer hides Cmd_End: the window's close is the way out
         Avvio.Base.Close()
     End Sub

@@ -130,8 +130,9 @@ Public Class OnlineTests
     ''' <summary>In the child, logs in and sends MESSAGGIO, then waits: a test that ends the program
     ''' sees no "passed". In the host, returns the child's output.</summary>
     Private Function Dopo_L_Accesso(ByVal messaggio As String, Optional ByVal answer As String = "OK", Optional ByVal folder As String = Nothing,
+                                    Optional ByVal http_proxy As String = "",
                                     <Runtime.CompilerServices.CallerMemberName> Optional ByVal test As String = "") As String
-        Dim output = Programs.In_Child(Me, answer, folder, test)
+        Dim output = Programs.In_Child(Me, answer, folder, http_proxy, test)
         If output Is Nothing Then
             Using peer As New Peer
                 peer.Accesso()
@@ -158,15 +159,23 @@ Public Class OnlineTests
     End Sub
 
     <Fact>
-    Public Sub COMM19_Yes_With_1_Writes_Path_Txt_Starts_The_Update_And_Ends()
-        Dim folder = Programs.New_Folder()
-        ' Upgrade.exe is Tests.exe here, which leaves started.txt when started without arguments
-        File.Copy(Path.Combine(folder, "Tests.exe"), Path.Combine(folder, "Upgrade.exe"), True)
-        Dim output = Dopo_L_Accesso("COMM19*1*Omb_203.zip*Nuova versione*", "Yes", folder)
-        If output Is Nothing Then Return
-        Assert.Equal("MessageBox Aggiornamento Relase: Nuova versione", output.Trim())
-        Assert.Equal({folder, "Omb_203.zip", "Omb.exe"}, File.ReadAllLines(Path.Combine(folder, "path.txt")))
-        Assert.True(Peer.Attendi(Function() File.Exists(Path.Combine(folder, "started.txt"))))
+    Public Sub COMM19_Yes_With_1_Ends_And_Upgrade_Exe_Updates_And_Restarts_Omb_Exe()
+        Dim folder As String = Nothing, http_proxy = "", host As Diagnostics.Process = Nothing
+        If Environment.GetEnvironmentVariable("TEST_CHILD") Is Nothing Then
+            folder = Programs.New_Folder()
+            ' the update's Omb.exe is Tests.exe, which leaves started.txt in its folder
+            host = Programs.Start_Update_Host("Omb_203.zip", "Omb.exe", http_proxy)
+        End If
+        Try
+            Dim output = Dopo_L_Accesso("COMM19*1*Omb_203.zip*Nuova versione*", "Yes", folder, http_proxy)
+            If output Is Nothing Then Return
+            ' then what Upgrade.exe writes: the trace of aggiornamento.txt's Process.Start under Mono
+            Assert.StartsWith("MessageBox Aggiornamento Relase: Nuova versione", output.Trim())
+            ' Upgrade.exe read path.txt in the test's folder, downloaded and unzipped there, and restarted Omb.exe from it
+            Assert.True(Peer.Attendi(Function() File.Exists(Path.Combine(folder, "started.txt"))))
+        Finally
+            host?.Kill()
+        End Try
     End Sub
 
     <Fact>

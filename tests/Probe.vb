@@ -4,13 +4,13 @@
 ''' there (Programs.In_Child) and ends with "passed" or the failure. Each message box shown is
 ''' written to the console as "MessageBox caption: text" and answered with PROBE_ANSWER (Yes, No,
 ''' ...; default OK). Started with no arguments, as a program that another one starts, it writes
-''' started.txt in its working directory.
+''' started.txt in its own folder, the one its parts are loaded from.
 ''' </summary>
 Module Probe
 
     Sub Main(ByVal args() As String)
         If args.Length = 0 Then
-            File.WriteAllText("started.txt", "")
+            File.WriteAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "started.txt"), "")
             Exit Sub
         End If
         Console.OutputEncoding = Text.Encoding.UTF8

@@ -14,7 +14,8 @@ Public Class Programs
         Return folder
     End Function
 
-    ''' <summary>Runs PROGRAM through the probe in FOLDER until it ends; returns what it wrote.</summary>
+    ''' <summary>Runs PROGRAM through the probe in FOLDER until it ends; returns what it wrote, and
+    ''' "killed at the time limit" if it did not end by itself.</summary>
     Public Shared Function Run(ByVal folder As String, ByVal program As String, Optional ByVal answer As String = "OK",
                                Optional ByVal seconds As Integer = 60, Optional ByVal http_proxy As String = "",
                                Optional ByVal arguments As String = Nothing) As String
@@ -28,9 +29,10 @@ Public Class Programs
         start.EnvironmentVariables("TEST_CHILD") = "1"
         Using child = Process.Start(start)
             Dim output = child.StandardOutput.ReadToEndAsync()
-            If Not child.WaitForExit(seconds * 1000) Then child.Kill()
+            Dim killed = Not child.WaitForExit(seconds * 1000)
+            If killed Then child.Kill()
             child.WaitForExit()
-            Return output.Result
+            Return output.Result & If(killed, "killed at the time limit", "")
         End Using
     End Function
 
@@ -38,12 +40,13 @@ Public Class Programs
     ''' In the test host, runs the calling test of TESTS again in a child process, from a new folder,
     ''' so that Application.StartupPath is that folder as it is for Omb.exe, and returns what it
     ''' wrote ("passed" last when the test's body ran through); in that child it returns Nothing and
-    ''' the test's body runs. FOLDER, a folder of New_Folder's, may be given.
+    ''' the test's body runs. FOLDER, a folder of New_Folder's, and the child's HTTP_PROXY may be given.
     ''' </summary>
     Public Shared Function In_Child(ByVal tests As Object, Optional ByVal answer As String = "OK", Optional ByVal folder As String = Nothing,
+                                    Optional ByVal http_proxy As String = "",
                                     <Runtime.CompilerServices.CallerMemberName> Optional ByVal test As String = "") As String
         If Environment.GetEnvironmentVariable("TEST_CHILD") IsNot Nothing Then Return Nothing
-        Return Run(If(folder, New_Folder()), "", answer, 120, "", "run " & tests.GetType().FullName & " " & test)
+        Return Run(If(folder, New_Folder()), "", answer, 120, http_proxy, "run " & tests.GetType().FullName & " " & test)
     End Function
 
     ''' <summary>In the test host, runs the calling test in a child and checks that its body ran
@@ -75,6 +78,20 @@ Public Class Programs
                 Threading.Thread.Sleep(100)
             End Try
         Next
+    End Function
+
+    ''' <summary>Starts the update host's stand-in on a free port, serving ZIP_NAME: a zip of nuovo.txt
+    ''' and PROGRAM, a copy of Tests.exe (which leaves started.txt when started without arguments).
+    ''' HTTP_PROXY gets the address to reach it by.</summary>
+    Public Shared Function Start_Update_Host(ByVal zip_name As String, ByVal program As String, ByRef http_proxy As String) As Process
+        Dim served = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(Path.Combine(served, "content"))
+        File.WriteAllText(Path.Combine(served, "content", "nuovo.txt"), "versione nuova")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Tests.exe"), Path.Combine(served, "content", program))
+        IO.Compression.ZipFile.CreateFromDirectory(Path.Combine(served, "content"), Path.Combine(served, zip_name))
+        Dim port = Free_Port()
+        http_proxy = "http://127.0.0.1:" & port & "/"
+        Return Start_Server(Stub("update_host.py") & " " & served & " " & port, port)
     End Function
 
     ''' <summary>The path of a stand-in of stubs/.</summary>

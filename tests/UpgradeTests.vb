@@ -1,5 +1,3 @@
-Imports System.IO.Compression
-
 Public Class UpgradeTests
 
     <Fact>
@@ -14,20 +12,17 @@ Public Class UpgradeTests
     End Sub
 
     ''' <summary>Runs Upgrade.exe in a new folder whose path.txt names ZIP_NAME and Riavvio.exe, against
-    ''' the update host stand-in serving a zip "upd.zip" of nuovo.txt and Riavvio.exe (a copy of Tests.exe).</summary>
+    ''' the update host stand-in serving "upd.zip" (Programs.Start_Update_Host).</summary>
     Private Function Run_Update(ByVal zip_name As String, ByRef folder As String) As String
         folder = Programs.New_Folder()
-        Dim served = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(Path.Combine(served, "content"))
-        File.WriteAllText(Path.Combine(served, "content", "nuovo.txt"), "versione nuova")
-        File.Copy(Path.Combine(folder, "Tests.exe"), Path.Combine(served, "content", "Riavvio.exe"))
-        ZipFile.CreateFromDirectory(Path.Combine(served, "content"), Path.Combine(served, "upd.zip"))
         File.WriteAllLines(Path.Combine(folder, "path.txt"), {folder, zip_name, "Riavvio.exe"})
-        Dim port = Programs.Free_Port()
-        Using host = Programs.Start_Server(Programs.Stub("update_host.py") & " " & served & " " & port, port)
-            Run_Update = Programs.Run(folder, "Upgrade.exe", http_proxy:="http://127.0.0.1:" & port & "/")
+        Dim http_proxy As String = Nothing
+        Dim host = Programs.Start_Update_Host("upd.zip", "Riavvio.exe", http_proxy)
+        Try
+            Return Programs.Run(folder, "Upgrade.exe", http_proxy:=http_proxy)
+        Finally
             host.Kill()
-        End Using
+        End Try
     End Function
 
     <Fact>
@@ -38,11 +33,7 @@ Public Class UpgradeTests
         Assert.Equal("versione nuova", File.ReadAllText(Path.Combine(folder, "nuovo.txt")))
         Assert.False(File.Exists(Path.Combine(folder, "upd.zip")))
         Assert.False(File.Exists(Path.Combine(folder, "path.txt")))
-        For i = 1 To 100
-            If File.Exists(Path.Combine(folder, "started.txt")) Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-        Assert.True(File.Exists(Path.Combine(folder, "started.txt")))
+        Assert.True(Peer.Attendi(Function() File.Exists(Path.Combine(folder, "started.txt"))))
     End Sub
 
     <Fact>

@@ -92,7 +92,7 @@ NOUNZIP:
 
     Private Sub Riapre_Programma_Dopo_Aggiornamento()
         Dim pic As New Process
-        pic.StartInfo.FileName = Application.StartupPath & "\" & NOME_PROGRAMMA
+        pic.StartInfo.FileName = IO.Path.Combine(Application.StartupPath, NOME_PROGRAMMA)
         pic.StartInfo.WindowStyle = ProcessWindowStyle.Normal
         pic.Start()
 

@@ -1122,7 +1122,7 @@ Module M_Avvio
         ' after this call runs. So path.txt has to be written and closed, and Upgrade.exe started,
         ' before that line.
         Procedure = New Process
-        Procedure.StartInfo.FileName = Application.StartupPath & "\Upgrade.exe"
+        Procedure.StartInfo.FileName = IO.Path.Combine(Application.StartupPath, "Upgrade.exe")
         Procedure.StartInfo.WindowStyle = ProcessWindowStyle.Normal
         Procedure.Start()
         End

@@ -37,8 +37,11 @@ Module M_Grafici
     ''' Starts a series. An enlarged chart (ZOOM_*) gets thicker lines; BARRE draws bars from Y = 0.
     ''' </summary>
     Private Sub Nuova_Serie(ByVal GRAF As AxecGraph, ByVal LEGENDA As String, ByVal COLORE As Integer, ByVal ZOOM As Boolean, Optional ByVal BARRE As Boolean = False)
+        Dim SPESSORE As Short = 1
+
+        If ZOOM Then SPESSORE = 2
         GRAF.NewDataSet(LEGENDA)
-        GRAF.DataLine(COLORE, CShort(IIf(ZOOM, 2, 1)), CShort(1))
+        GRAF.DataLine(COLORE, SPESSORE, CShort(1))
         If BARRE Then GRAF.SymbolStyle(-3, -1, COLORE, -1, -1, False, 0, False, False, True, 0, False, "", -1)
     End Sub
 
@@ -371,8 +374,12 @@ Module M_Grafici
                 X_GRAF_STOR(i) = STOR_IND(r_rec + n - i, 1)
                 S_CLOSE(i) = Val(STOR_IND(r_rec + n - i, 5))
             Next
-            y1 = S_CLOSE.Skip(1).Min()
-            y2 = S_CLOSE.Skip(1).Max()
+            y1 = S_CLOSE(1)
+            y2 = S_CLOSE(1)
+            For i = 2 To n
+                If S_CLOSE(i) < y1 Then y1 = S_CLOSE(i)
+                If S_CLOSE(i) > y2 Then y2 = S_CLOSE(i)
+            Next
 
             .Graf_Sott.Reset()
             .Graf_Sott.NewGraph(SOT_DESC, 0, 0, y1 - (y2 - y1) * 0.05, y2 + (y2 - y1) * 0.05)
