@@ -35,6 +35,20 @@ Public Class OmbTests
         Assert.Equal(125, UBound(S_CLOSE)) : Assert.Equal("15/12/26", X_GRAF_STOR(125)) : Assert.Equal(30051.0, S_CLOSE(125))
         ' the OI shares add up to 1 over the strikes; the option pain's lowest point at 31500
         Assert.Equal(1.0, RIPART_C(5), 6) : Assert.Equal("31500", X_GRAF_STRAT(4)) : Assert.Equal(STRATEGIA.Skip(1).Min(), STRATEGIA(4))
+
+        ' a previous observation takes a leading slot of the weighted volatilities, unless it carries the -1 marker
+        O_ANT1(1, 0, 1) = "111226" : O_ANT1(1, 1, 3) = 5
+        Calcola_Ratio_PC_Volatilità_Ponderata_e_Popola_Msf(1)
+        Assert.Equal("31", DATA_RATIO_POND(0)) : Assert.Equal("11/12/26", DATA_RATIO_POND(1))
+        O_ANT1(1, 1, 3) = -1
+        Calcola_Ratio_PC_Volatilità_Ponderata_e_Popola_Msf(1)
+        Assert.Equal("30", DATA_RATIO_POND(0)) : Assert.Equal("15/12/26", DATA_RATIO_POND(1))
+        ' a history of fewer than 1000 days loads, and its file is closed again
+        Dim storico = Path.Combine(Application.StartupPath, "Archivi", "FtseMib_Storico.txt")
+        File.WriteAllLines(storico, File.ReadAllLines(storico).Take(300))
+        Carica_Storico_Indice()
+        Assert.Equal("30350", STOR_IND(300, 5)) : Assert.Null(STOR_IND(301, 5))
+        File.WriteAllText(storico, "")
     End Sub
 
     <Fact>

@@ -102,9 +102,11 @@ Public Class OnlineTests
 
             peer.Invia("COMM14*77*")
             Assert.Equal("COMM15*77*1*", peer.Ricevi())
+            ' a reply split over two reads, then two replies in one read
+            peer.Invia("COMM14*7") : Ritardo(1000) : peer.Invia("8*COMM20*Primo*")
+            Assert.Equal("COMM15*78*1*", peer.Ricevi())
 
             ' a second message while the first is open waits for OK
-            peer.Invia("COMM20*Primo*")
             Assert.True(Peer.Attendi(Function() Avvio.Msg.Visible AndAlso Avvio.Msg.Text_Msg_Server.Text = "Primo"))
             peer.Invia("COMM20*Secondo*")
             Assert.True(Peer.Attendi(Function() MSG_SERVER.Contains("Secondo")))

@@ -28,39 +28,39 @@ Module M_Calcoli
 
         ' flag_cond_vol decides whether the O_ANTn observation gets its own leading slot in the
         ' output arrays. It becomes True only when O_ANTn(1,0,1) differs from vbEmpty and none of
-        ' the four columns tested is −1.
+        ' its columns 3 to 6 carries the −1 missing-data marker, which sits on strike 1.
         flag_cond_vol = False
         Select Case N_SCAD
             Case 1
                 If M_Variabili.O_ANT1(1, 0, 1) <> vbEmpty _
-                    And M_Variabili.O_SC1(j, 1, 3) <> -1 _
-                    And M_Variabili.O_SC1(j, 1, 4) <> -1 _
-                    And M_Variabili.O_SC1(j, 1, 5) <> -1 _
-                    And M_Variabili.O_SC1(j, 1, 6) <> -1 Then
+                    And M_Variabili.O_ANT1(1, 1, 3) <> -1 _
+                    And M_Variabili.O_ANT1(1, 1, 4) <> -1 _
+                    And M_Variabili.O_ANT1(1, 1, 5) <> -1 _
+                    And M_Variabili.O_ANT1(1, 1, 6) <> -1 Then
                     flag_cond_vol = True
                 End If
             Case 2
                 If M_Variabili.O_ANT2(1, 0, 1) <> vbEmpty _
-                    And M_Variabili.O_SC2(j, 1, 3) <> -1 _
-                    And M_Variabili.O_SC2(j, 1, 4) <> -1 _
-                    And M_Variabili.O_SC2(j, 1, 5) <> -1 _
-                    And M_Variabili.O_SC2(j, 1, 6) <> -1 Then
+                    And M_Variabili.O_ANT2(1, 1, 3) <> -1 _
+                    And M_Variabili.O_ANT2(1, 1, 4) <> -1 _
+                    And M_Variabili.O_ANT2(1, 1, 5) <> -1 _
+                    And M_Variabili.O_ANT2(1, 1, 6) <> -1 Then
                     flag_cond_vol = True
                 End If
             Case 3
                 If M_Variabili.O_ANT3(1, 0, 1) <> vbEmpty _
-                    And M_Variabili.O_SC3(j, 1, 3) <> -1 _
-                    And M_Variabili.O_SC3(j, 1, 4) <> -1 _
-                    And M_Variabili.O_SC3(j, 1, 5) <> -1 _
-                    And M_Variabili.O_SC3(j, 1, 6) <> -1 Then
+                    And M_Variabili.O_ANT3(1, 1, 3) <> -1 _
+                    And M_Variabili.O_ANT3(1, 1, 4) <> -1 _
+                    And M_Variabili.O_ANT3(1, 1, 5) <> -1 _
+                    And M_Variabili.O_ANT3(1, 1, 6) <> -1 Then
                     flag_cond_vol = True
                 End If
             Case 4
                 If M_Variabili.O_ANT4(1, 0, 1) <> vbEmpty _
-                    And M_Variabili.O_SC4(j, 1, 3) <> -1 _
-                    And M_Variabili.O_SC4(j, 1, 4) <> -1 _
-                    And M_Variabili.O_SC4(j, 1, 5) <> -1 _
-                    And M_Variabili.O_SC4(j, 1, 6) <> -1 Then
+                    And M_Variabili.O_ANT4(1, 1, 3) <> -1 _
+                    And M_Variabili.O_ANT4(1, 1, 4) <> -1 _
+                    And M_Variabili.O_ANT4(1, 1, 5) <> -1 _
+                    And M_Variabili.O_ANT4(1, 1, 6) <> -1 Then
                     flag_cond_vol = True
                 End If
         End Select

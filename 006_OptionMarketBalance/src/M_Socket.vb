@@ -5,6 +5,7 @@ Module M_Socket
 
     Dim ClientSocket As TcpClient
     Dim ServerStream As NetworkStream
+    Dim RICEVUTO As String = ""   ' TESTO RICEVUTO DAL SERVER E NON ANCORA ANALIZZATO
 
 
     ' ------------------------------
@@ -14,7 +15,9 @@ Module M_Socket
     Sub Connessione_ClientSock()
 
         ' CONNESSIONE AL SERVER
+        If ClientSocket IsNot Nothing Then ClientSocket.Close()
         ClientSocket = New TcpClient()
+        RICEVUTO = ""
         ClientSocket.Connect(IP_SERVER, PORTA_SERVER)
 
         F_Base.Lbl_Stato.Text = "In Connessione"
@@ -125,7 +128,7 @@ Module M_Socket
         If Not ClientSocket.Connected Then
 
         Else
-            If ClientSocket.Available = 0 Then Exit Sub
+            If ClientSocket.Available = 0 And RICEVUTO = "" Then Exit Sub
 
             F_Base.Tmr_Sock.Enabled = False
 
@@ -133,10 +136,20 @@ Module M_Socket
             RISP = ""
             ServerStream = ClientSocket.GetStream()
             Dim CODICE(10024) As Byte
-            Dim NUM_BYTE As Integer = Math.Min(ClientSocket.ReceiveBufferSize, CODICE.Length)
-            ServerStream.Read(CODICE, 0, NUM_BYTE)   ' LEGGE PACCHETTO DATI
-            Dim RISP_b As String = System.Text.Encoding.ASCII.GetString(CODICE)
-            RISP = RISP & RISP_b
+            Dim NUM_BYTE As Integer = Math.Min(ClientSocket.Available, CODICE.Length)
+            If NUM_BYTE > 0 Then NUM_BYTE = ServerStream.Read(CODICE, 0, NUM_BYTE)   ' LEGGE PACCHETTO DATI
+            Dim RISP_b As String = RICEVUTO & System.Text.Encoding.ASCII.GetString(CODICE, 0, NUM_BYTE)
+
+            ' UNA RISPOSTA FINISCE CON L'* CHE PRECEDE LA SEGUENTE (COMMxx) O CON L'* FINALE;
+            ' IL RESTO ATTENDE IL PROSSIMO GIRO DEL TIMER, UNA RISPOSTA INCOMPLETA IL SUO SEGUITO
+            Dim FINE As Integer = RISP_b.IndexOf("*COMM")
+            If FINE < 0 And RISP_b.EndsWith("*") Then FINE = RISP_b.Length - 1
+            RICEVUTO = RISP_b.Substring(FINE + 1)
+            If FINE < 0 Then
+                F_Base.Tmr_Sock.Enabled = True
+                Exit Sub
+            End If
+            RISP = RISP & RISP_b.Substring(0, FINE + 1)
 
             ' ANALIZZA RISPOSTE I COMANDI RICEVUTI DAL SERVER
             Select Case RISP.Substring(0, 6)
@@ -221,7 +234,7 @@ Module M_Socket
                     End If
                 Case "COMM25"
                     RISP_a = Split(RISP, "*")
-                    RISP_a(1) = Replace(RISP_a(1), "*", "")  ' ELIMINA ASTERISCHI INSERITI DALL'UTENTE
+                    RISP_a(1) = Replace(RISP.Substring(7), "*", "")  ' ELIMINA ASTERISCHI INSERITI DALL'UTENTE
                     For N As Integer = 10 To 99
                         RISP_a(1) = Replace(RISP_a(1), "COMM" & N, "") ' ELIMINA USO ILLECITO DI COMMx INSERITO DA UTENTE
                     Next

@@ -67,6 +67,7 @@ ERR1:
             End If
             i = i + 1
         Loop
+        r.Close()
     End Sub
     Public Sub Carica_Storico_Indice()
         Dim ARRAYSTR As String() 'array ddove gestisco la strutta temp
@@ -81,6 +82,7 @@ ERR1:
 
         For X = 1 To 1000
 
+            If r.EndOfStream Then Exit For ' STORICO PIU' CORTO: LE RIGHE RESTANTI RESTANO VUOTE
             ARRAYSTR = r.ReadLine.Split("|")
 
             arraytot = Split(ARRAYSTR(0), ";")
@@ -263,7 +265,7 @@ ERR1:
                     For X_MAT_GRID = 1 To NUM_GRID
                         Dim Trovato As Boolean = False
                         For X_ARR_POI = 1 To POI(X_POI, 0, 0)
-                            If PRE_MIN_ARR + (POI(0, 0, 3) * (X_MAT_GRID - 1)) = POI(X_POI, X_ARR_POI, 0) Then
+                            If Math.Abs(PRE_MIN_ARR + (POI(0, 0, 3) * (X_MAT_GRID - 1)) - POI(X_POI, X_ARR_POI, 0)) < 0.000001 Then
                                 O_SC1(X_POI, X_MAT_GRID, 0) = POI(X_POI, X_ARR_POI, 0)
                                 O_SC1(X_POI, X_MAT_GRID, 1) = POI(X_POI, X_ARR_POI, 1)
                                 O_SC1(X_POI, X_MAT_GRID, 2) = POI(X_POI, X_ARR_POI, 2)
@@ -322,7 +324,7 @@ ERR1:
                     For X_MAT_GRID = 1 To NUM_GRID
                         Dim Trovato As Boolean = False
                         For X_ARR_POI = 1 To POI(X_POI, 0, 0)
-                            If PRE_MIN_ARR + (POI(0, 0, 3) * (X_MAT_GRID - 1)) = POI(X_POI, X_ARR_POI, 0) Then
+                            If Math.Abs(PRE_MIN_ARR + (POI(0, 0, 3) * (X_MAT_GRID - 1)) - POI(X_POI, X_ARR_POI, 0)) < 0.000001 Then
                                 O_SC2(X_POI, X_MAT_GRID, 0) = POI(X_POI, X_ARR_POI, 0)
                                 O_SC2(X_POI, X_MAT_GRID, 1) = POI(X_POI, X_ARR_POI, 1)
                                 O_SC2(X_POI, X_MAT_GRID, 2) = POI(X_POI, X_ARR_POI, 2)
@@ -380,7 +382,7 @@ ERR1:
                     For X_MAT_GRID = 1 To NUM_GRID
                         Dim Trovato As Boolean = False
                         For X_ARR_POI = 1 To POI(X_POI, 0, 0)
-                            If PRE_MIN_ARR + (POI(0, 0, 3) * (X_MAT_GRID - 1)) = POI(X_POI, X_ARR_POI, 0) Then
+                            If Math.Abs(PRE_MIN_ARR + (POI(0, 0, 3) * (X_MAT_GRID - 1)) - POI(X_POI, X_ARR_POI, 0)) < 0.000001 Then
                                 O_SC3(X_POI, X_MAT_GRID, 0) = POI(X_POI, X_ARR_POI, 0)
                                 O_SC3(X_POI, X_MAT_GRID, 1) = POI(X_POI, X_ARR_POI, 1)
                                 O_SC3(X_POI, X_MAT_GRID, 2) = POI(X_POI, X_ARR_POI, 2)
@@ -439,7 +441,7 @@ ERR1:
                     For X_MAT_GRID = 1 To NUM_GRID
                         Dim Trovato As Boolean = False
                         For X_ARR_POI = 1 To POI(X_POI, 0, 0)
-                            If PRE_MIN_ARR + (POI(0, 0, 3) * (X_MAT_GRID - 1)) = POI(X_POI, X_ARR_POI, 0) Then
+                            If Math.Abs(PRE_MIN_ARR + (POI(0, 0, 3) * (X_MAT_GRID - 1)) - POI(X_POI, X_ARR_POI, 0)) < 0.000001 Then
                                 O_SC4(X_POI, X_MAT_GRID, 0) = POI(X_POI, X_ARR_POI, 0)
                                 O_SC4(X_POI, X_MAT_GRID, 1) = POI(X_POI, X_ARR_POI, 1)
                                 O_SC4(X_POI, X_MAT_GRID, 2) = POI(X_POI, X_ARR_POI, 2)
