@@ -166,7 +166,7 @@ Public Class OnlineTests
         If Environment.GetEnvironmentVariable("TEST_CHILD") Is Nothing Then
             folder = Programs.New_Folder()
             ' the update's Omb.exe is Tests.exe, which leaves started.txt in its folder
-            host = Programs.Start_Update_Host("Omb_203.zip", "Omb.exe", http_proxy)
+            host = Programs.Start_Update_Host("Omb_203.zip", "Omb.exe", folder, http_proxy)
         End If
         Try
             Dim output = Dopo_L_Accesso("COMM19*1*Omb_203.zip*Nuova versione*", "Yes", folder, http_proxy)

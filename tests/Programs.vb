@@ -15,7 +15,8 @@ Public Class Programs
     End Function
 
     ''' <summary>Runs PROGRAM through the probe in FOLDER until it ends; returns what it wrote, and
-    ''' "killed at the time limit" if it did not end by itself.</summary>
+    ''' "killed at the time limit" if it did not end by itself. Mono's store of trusted certificates
+    ''' is FOLDER's (XDG_CONFIG_HOME), where the update host's stand-in leaves its own.</summary>
     Public Shared Function Run(ByVal folder As String, ByVal program As String, Optional ByVal answer As String = "OK",
                                Optional ByVal seconds As Integer = 60, Optional ByVal http_proxy As String = "",
                                Optional ByVal arguments As String = Nothing) As String
@@ -26,13 +27,15 @@ Public Class Programs
         start.EnvironmentVariables("LANG") = "it_IT.UTF-8"
         start.EnvironmentVariables("PROBE_ANSWER") = answer
         start.EnvironmentVariables("http_proxy") = http_proxy
+        start.EnvironmentVariables("XDG_CONFIG_HOME") = folder
         start.EnvironmentVariables("TEST_CHILD") = "1"
         Using child = Process.Start(start)
             Dim output = child.StandardOutput.ReadToEndAsync()
             Dim killed = Not child.WaitForExit(seconds * 1000)
             If killed Then child.Kill()
             child.WaitForExit()
-            Return output.Result & If(killed, "killed at the time limit", "")
+            ' a program that it started and that still runs holds the output open: then none is returned
+            Return If(output.Wait(seconds * 1000), output.Result, "") & If(killed, "killed at the time limit", "")
         End Using
     End Function
 
@@ -82,8 +85,8 @@ Public Class Programs
 
     ''' <summary>Starts the update host's stand-in on a free port, serving ZIP_NAME: a zip of nuovo.txt
     ''' and PROGRAM, a copy of Tests.exe (which leaves started.txt when started without arguments).
-    ''' HTTP_PROXY gets the address to reach it by.</summary>
-    Public Shared Function Start_Update_Host(ByVal zip_name As String, ByVal program As String, ByRef http_proxy As String) As Process
+    ''' HTTP_PROXY gets the address to reach it by; a program run in FOLDER trusts its certificate.</summary>
+    Public Shared Function Start_Update_Host(ByVal zip_name As String, ByVal program As String, ByVal folder As String, ByRef http_proxy As String) As Process
         Dim served = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(Path.Combine(served, "content"))
         File.WriteAllText(Path.Combine(served, "content", "nuovo.txt"), "versione nuova")
@@ -91,7 +94,7 @@ Public Class Programs
         IO.Compression.ZipFile.CreateFromDirectory(Path.Combine(served, "content"), Path.Combine(served, zip_name))
         Dim port = Free_Port()
         http_proxy = "http://127.0.0.1:" & port & "/"
-        Return Start_Server(Stub("update_host.py") & " " & served & " " & port, port)
+        Return Start_Server(Stub("update_host.py") & " " & served & " " & port & " " & folder, port)
     End Function
 
     ''' <summary>The path of a stand-in of stubs/.</summary>

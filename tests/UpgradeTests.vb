@@ -17,7 +17,7 @@ Public Class UpgradeTests
         folder = Programs.New_Folder()
         File.WriteAllLines(Path.Combine(folder, "path.txt"), {folder, zip_name, "Riavvio.exe"})
         Dim http_proxy As String = Nothing
-        Dim host = Programs.Start_Update_Host("upd.zip", "Riavvio.exe", http_proxy)
+        Dim host = Programs.Start_Update_Host("upd.zip", "Riavvio.exe", folder, http_proxy)
         Try
             Return Programs.Run(folder, "Upgrade.exe", http_proxy:=http_proxy)
         Finally

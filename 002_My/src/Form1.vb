@@ -62,7 +62,7 @@ Public Class Form1
 
         On Error GoTo NOFILEZIP
         Dim MList As New System.Net.WebClient
-        MList.DownloadFile("http://www.softwareupdates.example/upgrade/" & NOME_FILE_AGG, Application.StartupPath & "\" & NOME_FILE_AGG)
+        MList.DownloadFile("https://www.softwareupdates.example/upgrade/" & NOME_FILE_AGG, Application.StartupPath & "\" & NOME_FILE_AGG)
         Exit Sub
 NOFILEZIP:
         Beep()
