@@ -61,8 +61,8 @@ Public Class Form1
     Private Sub Scarica_File_Zip()
 
         On Error GoTo NOFILEZIP
-        Dim MList As New System.Net.WebClient
-        MList.DownloadFile("https://www.softwareupdates.example/upgrade/" & NOME_FILE_AGG, Application.StartupPath & "\" & NOME_FILE_AGG)
+        Dim myWebClient As New System.Net.WebClient
+        myWebClient.DownloadFile("https://www.softwareupdates.example/upgrade/" & NOME_FILE_AGG, Application.StartupPath & "\" & NOME_FILE_AGG)
         Exit Sub
 NOFILEZIP:
         Beep()
