@@ -56,31 +56,31 @@ namespace EvvoDor {
         /// Every event method forwards to its delegate only when one is assigned. With no handler,
         /// the event is dropped and any ref arguments go back to the native caller unchanged.
         /// </summary>
-        public void Status(string a, double b, ref int c) {
+        public void Status(string filename, double progress, ref int cancel) {
             if ((this.m_StatusDelegate != null)) {
-                // c is passed by ref, so a value the handler writes into it is what the native
+                // cancel is passed by ref, so a value the handler writes into it is what the native
                 // component sees after the event returns.
-                this.m_StatusDelegate(a, b, ref c);
+                this.m_StatusDelegate(filename, progress, ref cancel);
             }
             return;
         }
         
         /// <summary>
-        /// d is the only ref argument here. Changes the handler makes to a, b, c or e are not seen
-        /// by the caller.
+        /// cancel is the only ref argument here. Changes the handler makes to filename, position,
+        /// uncompressedData or endOfData are not seen by the caller.
         /// </summary>
-        public void DataIn(string a, double b, object c, ref int d, int e) {
+        public void DataIn(string filename, double position, object uncompressedData, ref int cancel, int endOfData) {
             // The check and the call read the field twice. If another thread clears it in between,
             // the call can hit a null delegate.
             if ((this.m_DataInDelegate != null)) {
-                this.m_DataInDelegate(a, b, c, ref d, e);
+                this.m_DataInDelegate(filename, position, uncompressedData, ref cancel, endOfData);
             }
             return;
         }
         
-        public void OverallStatus(string a, double b, ref int c) {
+        public void OverallStatus(string filename, double progress, ref int cancel) {
             if ((this.m_OverallStatusDelegate != null)) {
-                this.m_OverallStatusDelegate(a, b, ref c);
+                this.m_OverallStatusDelegate(filename, progress, ref cancel);
             }
             return;
         }
@@ -90,9 +90,9 @@ namespace EvvoDor {
         /// before the component goes on with the file. When no handler is set, all of them come
         /// back exactly as passed.
         /// </summary>
-        public void ZipPreprocessFile(ref string a, ref System.DateTime b, ref int c, ref string d, ref int e) {
+        public void ZipPreprocessFile(ref string filename, ref System.DateTime fileDate, ref int fileAttrib, ref string fileComment, ref int cancel) {
             if ((this.m_ZipPreprocessFileDelegate != null)) {
-                this.m_ZipPreprocessFileDelegate(ref a, ref b, ref c, ref d, ref e);
+                this.m_ZipPreprocessFileDelegate(ref filename, ref fileDate, ref fileAttrib, ref fileComment, ref cancel);
             }
             return;
         }
@@ -100,31 +100,31 @@ namespace EvvoDor {
         /// <summary>
         /// Like ZipPreprocessFile but with four ref arguments and no string besides the first.
         /// </summary>
-        public void UnzipPreprocessFile(ref string a, ref System.DateTime b, ref int c, ref int d) {
+        public void UnzipPreprocessFile(ref string filename, ref System.DateTime fileDate, ref int fileAttrib, ref int cancel) {
             if ((this.m_UnzipPreprocessFileDelegate != null)) {
-                this.m_UnzipPreprocessFileDelegate(ref a, ref b, ref c, ref d);
+                this.m_UnzipPreprocessFileDelegate(ref filename, ref fileDate, ref fileAttrib, ref cancel);
             }
             return;
         }
         
         /// <summary>
-        /// b is a ref object, so the handler can supply a value of any type in it. When no handler
-        /// is set, b keeps whatever the caller passed, which may be null.
+        /// dataToCompress is a ref object, so the handler can supply a value of any type in it. When
+        /// no handler is set, dataToCompress keeps whatever the caller passed, which may be null.
         /// </summary>
-        public void GetData(string a, ref object b, ref int c) {
+        public void GetData(string filename, ref object dataToCompress, ref int endOfData) {
             if ((this.m_GetDataDelegate != null)) {
-                this.m_GetDataDelegate(a, ref b, ref c);
+                this.m_GetDataDelegate(filename, ref dataToCompress, ref endOfData);
             }
             return;
         }
         
         /// <summary>
-        /// Only d is ref. a, b and c are inputs the handler can read but cannot change for the
-        /// caller.
+        /// Only cancel is ref. drive, diskNo and reason are inputs the handler can read but cannot
+        /// change for the caller.
         /// </summary>
-        public void ChangeDisk(string a, int b, int c, ref int d) {
+        public void ChangeDisk(string drive, int diskNo, int reason, ref int cancel) {
             if ((this.m_ChangeDiskDelegate != null)) {
-                this.m_ChangeDiskDelegate(a, b, c, ref d);
+                this.m_ChangeDiskDelegate(drive, diskNo, reason, ref cancel);
             }
             return;
         }

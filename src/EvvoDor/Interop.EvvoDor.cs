@@ -11,7 +11,7 @@ namespace EvvoDor
 	// TypeLibType: 4160
 	[ComImport]
 	[Guid("22208CAD-22D3-11d5-94D9-98D9EAC84C70")]
-	[TypeLibType(4160)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	public interface IEvvotraZIPCtrl
 	{
 		[DispId(1)]
@@ -387,8 +387,8 @@ namespace EvvoDor
 	// TypeLibType: 2
 	[ComImport]
 	[Guid("22208CAF-22D3-11d5-94D9-98D9EAC84C70")]
-	[TypeLibType(4096)]
-	[InterfaceType(2)]
+	[TypeLibType(TypeLibTypeFlags.FDispatchable)]
+	[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 	public interface _IEvvotraZIPCtrlEvents
 	{
 		/// <param name="Filename">[In] BSTR Filename</param>
@@ -494,7 +494,7 @@ namespace EvvoDor
 			ref int Cancel);
 	}
 	[ComEventInterface(typeof(_IEvvotraZIPCtrlEvents), typeof(_IEvvotraZIPCtrlEvents_EventProvider))]
-	[TypeLibType(16)]
+	[TypeLibType(TypeLibTypeFlags.FHidden)]
 	[ComVisible(false)]
 	public interface _IEvvotraZIPCtrlEvents_Event
 	{

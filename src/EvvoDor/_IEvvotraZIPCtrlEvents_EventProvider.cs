@@ -8,11 +8,11 @@ namespace EvvoDor
         /// Wraps the component's connection point container. Each handler added to any event gets
         /// its own sink and its own Advise cookie, so one handler means one native connection.
         /// </summary>
-        public _IEvvotraZIPCtrlEvents_EventProvider(object _ConnectionPoint)
+        public _IEvvotraZIPCtrlEvents_EventProvider(object connectionPointContainer)
         {
             // A COM object that does not expose IConnectionPointContainer makes this cast throw
             // InvalidCastException, so construction fails before any event can be attached.
-            m_ConnectionPointContainer = (System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)_ConnectionPoint;
+            m_ConnectionPointContainer = (System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)connectionPointContainer;
         }
 
         private System.Runtime.InteropServices.ComTypes.IConnectionPointContainer m_ConnectionPointContainer;
@@ -384,14 +384,14 @@ namespace EvvoDor
         /// </summary>
         private void Init()
         {
-            System.Runtime.InteropServices.ComTypes.IConnectionPoint tmp;
+            System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint;
             // The interface ID of the event interface whose connection point is requested.
-            Guid tmpGuiid = new Guid(new byte[] { 0xaf, 0x8c, 0x20, 0x22, 0xd3, 0x22, 0xd5, 0x11, 0x94, 0xd9, 0x98, 0xd9, 0xea, 0xc8, 0x4c,
+            Guid eventInterfaceId = new Guid(new byte[] { 0xaf, 0x8c, 0x20, 0x22, 0xd3, 0x22, 0xd5, 0x11, 0x94, 0xd9, 0x98, 0xd9, 0xea, 0xc8, 0x4c,
                  0x70 });
             // A failing HRESULT surfaces as an exception before either field is assigned, so the
             // provider stays disconnected and the next add tries again.
-            m_ConnectionPointContainer.FindConnectionPoint(ref tmpGuiid, out tmp);
-            m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)tmp;
+            m_ConnectionPointContainer.FindConnectionPoint(ref eventInterfaceId, out connectionPoint);
+            m_ConnectionPoint = connectionPoint;
             // A fresh list starts empty, so counts in remove always refer to this connection
             // point's sinks.
             m_aEventSinkHelpers = new ArrayList();
