@@ -91,19 +91,19 @@ NOUNZIP:
     End Sub
 
     Private Sub Riapre_Programma_Dopo_Aggiornamento()
-        Dim pic As New Process
-        pic.StartInfo.FileName = IO.Path.Combine(Application.StartupPath, NOME_PROGRAMMA)
-        pic.StartInfo.WindowStyle = ProcessWindowStyle.Normal
-        pic.Start()
+        Dim Procedure As New Process
+        Procedure.StartInfo.FileName = IO.Path.Combine(Application.StartupPath, NOME_PROGRAMMA)
+        Procedure.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+        Procedure.Start()
 
     End Sub
 
     Private Sub Apre_File_Testo_Aggiornamento()
-        Dim pic As New Process
+        Dim Procedure As New Process
 
-        pic.StartInfo.FileName = Application.StartupPath & "\aggiornamento.txt"
-        pic.StartInfo.WindowStyle = ProcessWindowStyle.Normal
-        pic.Start()
+        Procedure.StartInfo.FileName = Application.StartupPath & "\aggiornamento.txt"
+        Procedure.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+        Procedure.Start()
 
     End Sub
 
