@@ -44,27 +44,27 @@ namespace ecGraphOcx
         /// Coordinates are passed by reference, so values the handler assigns are returned to the
         /// control.
         /// </summary>
-        public void Click(ref double a, ref double b)
+        public void Click(ref double x, ref double y)
         {
             if ((this.m_ClickDelegate != null))
             {
-                this.m_ClickDelegate(ref a, ref b);
+                this.m_ClickDelegate(ref x, ref y);
             }
         }
         
-        public void DblClick(ref double a, ref double b)
+        public void DblClick(ref double x, ref double y)
         {
             if ((this.m_DblClickDelegate != null))
             {
-                this.m_DblClickDelegate(ref a, ref b);
+                this.m_DblClickDelegate(ref x, ref y);
             }
         }
         
-        public void MouseMove(ref double a, ref double b)
+        public void MouseMove(ref double x, ref double y)
         {
             if ((this.m_MouseMoveDelegate != null))
             {
-                this.m_MouseMoveDelegate(ref a, ref b);
+                this.m_MouseMoveDelegate(ref x, ref y);
             }
         }
         
@@ -72,11 +72,11 @@ namespace ecGraphOcx
         /// KeyAscii is passed by reference along with the coordinates, so handler changes to any of
         /// them go back to the control.
         /// </summary>
-        public void KeyPress(ref short a, ref double b, ref double c)
+        public void KeyPress(ref short keyAscii, ref double x, ref double y)
         {
             if ((this.m_KeyPressDelegate != null))
             {
-                this.m_KeyPressDelegate(ref a, ref b, ref c);
+                this.m_KeyPressDelegate(ref keyAscii, ref x, ref y);
             }
         }
         
@@ -119,11 +119,11 @@ namespace ecGraphOcx
         /// <summary>
         /// Both strings cross as BSTRs in each direction, so a handler may replace them.
         /// </summary>
-        public void ErrorMsg(ref string a, ref string b)
+        public void ErrorMsg(ref string source, ref string description)
         {
             if ((this.m_ErrorMsgDelegate != null))
             {
-                this.m_ErrorMsgDelegate(ref a, ref b);
+                this.m_ErrorMsgDelegate(ref source, ref description);
             }
         }
         
