@@ -27,79 +27,79 @@ Partial Public Class F_Base
                 ' The rectangle sits one pixel outside the panel on every side, in group box
                 ' coordinates. For example, a panel at (10, 20) sized 300 x 200 gives a rectangle
                 ' at (9, 19) sized 302 x 202.
-                Base = Pan_FutOI.Left - 1
+                Cx = Pan_FutOI.Left - 1
                 Cy = Pan_FutOI.Top - 1
-                Cx = Pan_FutOI.Width + 2
+                Base = Pan_FutOI.Width + 2
                 Altezza = Pan_FutOI.Height + 2
                 ' CreateGraphics draws outside the Paint cycle, so the frame disappears whenever
                 ' the group box repaints and must be drawn again.
-                Frm_FutOI.CreateGraphics.DrawRectangle(RettOIFUT, Base, Cy, Cx, Altezza)
+                Frm_FutOI.CreateGraphics.DrawRectangle(RettOIFUT, Cx, Cy, Base, Altezza)
 
             Case "OIOPZ"
                 RettOpzOI = New Pen(System.Drawing.Color.Black, 2)
-                Base = Pan_OI.Left - 1
+                Cx = Pan_OI.Left - 1
                 Cy = Pan_OI.Top - 1
-                Cx = Pan_OI.Width + 2
+                Base = Pan_OI.Width + 2
                 Altezza = Pan_OI.Height + 2
-                Frm_OI.CreateGraphics.DrawRectangle(RettOpzOI, Base, Cy, Cx, Altezza)
+                Frm_OI.CreateGraphics.DrawRectangle(RettOpzOI, Cx, Cy, Base, Altezza)
 
             Case "DIFFOI"
                 RettDiffOI = New Pen(System.Drawing.Color.Black, 2)
-                Base = Pan_GrafDiffOI.Left - 1
+                Cx = Pan_GrafDiffOI.Left - 1
                 Cy = Pan_GrafDiffOI.Top - 1
-                Cx = Pan_GrafDiffOI.Width + 2
+                Base = Pan_GrafDiffOI.Width + 2
                 Altezza = Pan_GrafDiffOI.Height + 2
-                Frm_GrafDiffOI.CreateGraphics.DrawRectangle(RettDiffOI, Base, Cy, Cx, Altezza)
+                Frm_GrafDiffOI.CreateGraphics.DrawRectangle(RettDiffOI, Cx, Cy, Base, Altezza)
 
             Case "SMILE"
                 RettSmile = New Pen(System.Drawing.Color.Black, 2)
-                Base = Pan_GrafSmile.Left - 1
+                Cx = Pan_GrafSmile.Left - 1
                 Cy = Pan_GrafSmile.Top - 1
-                Cx = Pan_GrafSmile.Width + 2
+                Base = Pan_GrafSmile.Width + 2
                 Altezza = Pan_GrafSmile.Height + 2
-                Frm_GrafSmile.CreateGraphics.DrawRectangle(RettSmile, Base, Cy, Cx, Altezza)
+                Frm_GrafSmile.CreateGraphics.DrawRectangle(RettSmile, Cx, Cy, Base, Altezza)
 
             ' This chart's panel lives in Frm_GrafRPCPond, so the frame is drawn on that group
             ' box.
             Case "POND"
                 RettPond = New Pen(System.Drawing.Color.Black, 2)
-                Base = Pan_GrafVolaPond.Left - 1
+                Cx = Pan_GrafVolaPond.Left - 1
                 Cy = Pan_GrafVolaPond.Top - 1
-                Cx = Pan_GrafVolaPond.Width + 2
+                Base = Pan_GrafVolaPond.Width + 2
                 Altezza = Pan_GrafVolaPond.Height + 2
-                Frm_GrafRPCPond.CreateGraphics.DrawRectangle(RettPond, Base, Cy, Cx, Altezza)
+                Frm_GrafRPCPond.CreateGraphics.DrawRectangle(RettPond, Cx, Cy, Base, Altezza)
 
             Case "OIRATIO"
                 RettOIRatio = New Pen(System.Drawing.Color.Black, 2)
-                Base = Pan_GrafOIRatio.Left - 1
+                Cx = Pan_GrafOIRatio.Left - 1
                 Cy = Pan_GrafOIRatio.Top - 1
-                Cx = Pan_GrafOIRatio.Width + 2
+                Base = Pan_GrafOIRatio.Width + 2
                 Altezza = Pan_GrafOIRatio.Height + 2
-                Frm_OIRatio.CreateGraphics.DrawRectangle(RettOIRatio, Base, Cy, Cx, Altezza)
+                Frm_OIRatio.CreateGraphics.DrawRectangle(RettOIRatio, Cx, Cy, Base, Altezza)
 
             Case "STRAT"
                 RettStrat = New Pen(System.Drawing.Color.Black, 2)
-                Base = Pan_Strat.Left - 1
+                Cx = Pan_Strat.Left - 1
                 Cy = Pan_Strat.Top - 1
-                Cx = Pan_Strat.Width + 2
+                Base = Pan_Strat.Width + 2
                 Altezza = Pan_Strat.Height + 2
-                Frm_Strat.CreateGraphics.DrawRectangle(RettStrat, Base, Cy, Cx, Altezza)
+                Frm_Strat.CreateGraphics.DrawRectangle(RettStrat, Cx, Cy, Base, Altezza)
 
             Case "RIP"
                 RettRipOI = New Pen(System.Drawing.Color.Black, 2)
-                Base = Pan_RipartOI.Left - 1
+                Cx = Pan_RipartOI.Left - 1
                 Cy = Pan_RipartOI.Top - 1
-                Cx = Pan_RipartOI.Width + 2
+                Base = Pan_RipartOI.Width + 2
                 Altezza = Pan_RipartOI.Height + 2
-                Frm_RipartOI.CreateGraphics.DrawRectangle(RettRipOI, Base, Cy, Cx, Altezza)
+                Frm_RipartOI.CreateGraphics.DrawRectangle(RettRipOI, Cx, Cy, Base, Altezza)
 
             Case "STOR"
                 RettStorOI = New Pen(System.Drawing.Color.Black, 2)
-                Base = Pan_GrafSott.Left - 1
+                Cx = Pan_GrafSott.Left - 1
                 Cy = Pan_GrafSott.Top - 1
-                Cx = Pan_GrafSott.Width + 2
+                Base = Pan_GrafSott.Width + 2
                 Altezza = Pan_GrafSott.Height + 2
-                Frm_GrafSott.CreateGraphics.DrawRectangle(RettStorOI, Base, Cy, Cx, Altezza)
+                Frm_GrafSott.CreateGraphics.DrawRectangle(RettStorOI, Cx, Cy, Base, Altezza)
 
         End Select
 
@@ -113,59 +113,59 @@ Partial Public Class F_Base
         Dim Base As Integer, Altezza As Integer, Cx As Integer, Cy As Integer
         Dim Rett As Pen = New Pen(M_Variabili.COLOR(0), 2)
 
-        Base = Pan_FutOI.Left - 1
+        Cx = Pan_FutOI.Left - 1
         Cy = Pan_FutOI.Top - 1
-        Cx = Pan_FutOI.Width + 2
+        Base = Pan_FutOI.Width + 2
         Altezza = Pan_FutOI.Height + 2
-        Frm_FutOI.CreateGraphics.DrawRectangle(Rett, Base, Cy, Cx, Altezza)
+        Frm_FutOI.CreateGraphics.DrawRectangle(Rett, Cx, Cy, Base, Altezza)
 
-        Base = Pan_OI.Left - 1
+        Cx = Pan_OI.Left - 1
         Cy = Pan_OI.Top - 1
-        Cx = Pan_OI.Width + 2
+        Base = Pan_OI.Width + 2
         Altezza = Pan_OI.Height + 2
-        Frm_OI.CreateGraphics.DrawRectangle(Rett, Base, Cy, Cx, Altezza)
+        Frm_OI.CreateGraphics.DrawRectangle(Rett, Cx, Cy, Base, Altezza)
 
-        Base = Pan_GrafDiffOI.Left - 1
+        Cx = Pan_GrafDiffOI.Left - 1
         Cy = Pan_GrafDiffOI.Top - 1
-        Cx = Pan_GrafDiffOI.Width + 2
+        Base = Pan_GrafDiffOI.Width + 2
         Altezza = Pan_GrafDiffOI.Height + 2
-        Frm_GrafDiffOI.CreateGraphics.DrawRectangle(Rett, Base, Cy, Cx, Altezza)
+        Frm_GrafDiffOI.CreateGraphics.DrawRectangle(Rett, Cx, Cy, Base, Altezza)
 
-        Base = Pan_GrafSmile.Left - 1
+        Cx = Pan_GrafSmile.Left - 1
         Cy = Pan_GrafSmile.Top - 1
-        Cx = Pan_GrafSmile.Width + 2
+        Base = Pan_GrafSmile.Width + 2
         Altezza = Pan_GrafSmile.Height + 2
-        Frm_GrafSmile.CreateGraphics.DrawRectangle(Rett, Base, Cy, Cx, Altezza)
+        Frm_GrafSmile.CreateGraphics.DrawRectangle(Rett, Cx, Cy, Base, Altezza)
 
-        Base = Pan_GrafVolaPond.Left - 1
+        Cx = Pan_GrafVolaPond.Left - 1
         Cy = Pan_GrafVolaPond.Top - 1
-        Cx = Pan_GrafVolaPond.Width + 2
+        Base = Pan_GrafVolaPond.Width + 2
         Altezza = Pan_GrafVolaPond.Height + 2
-        Frm_GrafRPCPond.CreateGraphics.DrawRectangle(Rett, Base, Cy, Cx, Altezza)
+        Frm_GrafRPCPond.CreateGraphics.DrawRectangle(Rett, Cx, Cy, Base, Altezza)
 
-        Base = Pan_GrafOIRatio.Left - 1
+        Cx = Pan_GrafOIRatio.Left - 1
         Cy = Pan_GrafOIRatio.Top - 1
-        Cx = Pan_GrafOIRatio.Width + 2
+        Base = Pan_GrafOIRatio.Width + 2
         Altezza = Pan_GrafOIRatio.Height + 2
-        Frm_OIRatio.CreateGraphics.DrawRectangle(Rett, Base, Cy, Cx, Altezza)
+        Frm_OIRatio.CreateGraphics.DrawRectangle(Rett, Cx, Cy, Base, Altezza)
 
-        Base = Pan_Strat.Left - 1
+        Cx = Pan_Strat.Left - 1
         Cy = Pan_Strat.Top - 1
-        Cx = Pan_Strat.Width + 2
+        Base = Pan_Strat.Width + 2
         Altezza = Pan_Strat.Height + 2
-        Frm_Strat.CreateGraphics.DrawRectangle(Rett, Base, Cy, Cx, Altezza)
+        Frm_Strat.CreateGraphics.DrawRectangle(Rett, Cx, Cy, Base, Altezza)
 
-        Base = Pan_RipartOI.Left - 1
+        Cx = Pan_RipartOI.Left - 1
         Cy = Pan_RipartOI.Top - 1
-        Cx = Pan_RipartOI.Width + 2
+        Base = Pan_RipartOI.Width + 2
         Altezza = Pan_RipartOI.Height + 2
-        Frm_RipartOI.CreateGraphics.DrawRectangle(Rett, Base, Cy, Cx, Altezza)
+        Frm_RipartOI.CreateGraphics.DrawRectangle(Rett, Cx, Cy, Base, Altezza)
 
-        Base = Pan_GrafSott.Left - 1
+        Cx = Pan_GrafSott.Left - 1
         Cy = Pan_GrafSott.Top - 1
-        Cx = Pan_GrafSott.Width + 2
+        Base = Pan_GrafSott.Width + 2
         Altezza = Pan_GrafSott.Height + 2
-        Frm_GrafSott.CreateGraphics.DrawRectangle(Rett, Base, Cy, Cx, Altezza)
+        Frm_GrafSott.CreateGraphics.DrawRectangle(Rett, Cx, Cy, Base, Altezza)
 
     End Sub
 
