@@ -171,7 +171,7 @@ namespace ecGraphOcx
             System.Runtime.InteropServices.ComTypes.IConnectionPoint pCP;
             // Interface ID handed to FindConnectionPoint. It selects which of the container's
             // connection points the sinks are advised on.
-            Guid tmp = new Guid(new byte[] {
+            Guid iid = new Guid(new byte[] {
                         112,
                         36,
                         216,
@@ -190,7 +190,7 @@ namespace ecGraphOcx
                         75});
             // A failing HRESULT here surfaces as an exception. m_ConnectionPoint then stays null,
             // so the next add_ call tries Init again.
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref tmp, out pCP);
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref iid, out pCP);
             this.m_ConnectionPoint = pCP;
             // A new list is made on each Init. Sinks from an earlier connection point were all
             // removed before it was released.
@@ -212,12 +212,12 @@ namespace ecGraphOcx
                 // carries one delegate, and its other event methods fall through their null
                 // checks.
                 tmp = new __ecGraph_SinkHelper();
-                int tmp1 = 0;
+                int cookie = 0;
                 // Advise registers this sink with the control. The returned cookie is the only
                 // handle Unadvise accepts, so it is stored on the sink. If Advise throws, the sink
                 // is never added to the list.
-                this.m_ConnectionPoint.Advise(tmp, out tmp1);
-                tmp.m_dwCookie = tmp1;
+                this.m_ConnectionPoint.Advise(tmp, out cookie);
+                tmp.m_dwCookie = cookie;
                 // The delegate is set after Advise, so an event raised in between reaches a sink
                 // whose delegate is still null and is dropped.
                 tmp.m_ClickDelegate = eventHandler;
@@ -280,9 +280,9 @@ namespace ecGraphOcx
                     this.Init();
                 }
                 tmp = new __ecGraph_SinkHelper();
-                int tmp1 = 0;
-                this.m_ConnectionPoint.Advise(tmp, out tmp1);
-                tmp.m_dwCookie = tmp1;
+                int cookie = 0;
+                this.m_ConnectionPoint.Advise(tmp, out cookie);
+                tmp.m_dwCookie = cookie;
                 tmp.m_DblClickDelegate = eventHandler;
                 this.m_aEventSinkHelpers.Add(tmp);
             }
@@ -336,9 +336,9 @@ namespace ecGraphOcx
                     this.Init();
                 }
                 tmp = new __ecGraph_SinkHelper();
-                int tmp1 = 0;
-                this.m_ConnectionPoint.Advise(tmp, out tmp1);
-                tmp.m_dwCookie = tmp1;
+                int cookie = 0;
+                this.m_ConnectionPoint.Advise(tmp, out cookie);
+                tmp.m_dwCookie = cookie;
                 tmp.m_MouseMoveDelegate = eventHandler;
                 this.m_aEventSinkHelpers.Add(tmp);
             }
@@ -390,9 +390,9 @@ namespace ecGraphOcx
                     this.Init();
                 }
                 tmp = new __ecGraph_SinkHelper();
-                int tmp1 = 0;
-                this.m_ConnectionPoint.Advise(tmp, out tmp1);
-                tmp.m_dwCookie = tmp1;
+                int cookie = 0;
+                this.m_ConnectionPoint.Advise(tmp, out cookie);
+                tmp.m_dwCookie = cookie;
                 tmp.m_KeyPressDelegate = eventHandler;
                 this.m_aEventSinkHelpers.Add(tmp);
             }
@@ -445,9 +445,9 @@ namespace ecGraphOcx
                     this.Init();
                 }
                 tmp = new __ecGraph_SinkHelper();
-                int tmp1 = 0;
-                this.m_ConnectionPoint.Advise(tmp, out tmp1);
-                tmp.m_dwCookie = tmp1;
+                int cookie = 0;
+                this.m_ConnectionPoint.Advise(tmp, out cookie);
+                tmp.m_dwCookie = cookie;
                 tmp.m_NewGraphInFrontDelegate = eventHandler;
                 this.m_aEventSinkHelpers.Add(tmp);
             }
@@ -499,9 +499,9 @@ namespace ecGraphOcx
                     this.Init();
                 }
                 tmp = new __ecGraph_SinkHelper();
-                int tmp1 = 0;
-                this.m_ConnectionPoint.Advise(tmp, out tmp1);
-                tmp.m_dwCookie = tmp1;
+                int cookie = 0;
+                this.m_ConnectionPoint.Advise(tmp, out cookie);
+                tmp.m_dwCookie = cookie;
                 tmp.m_GraphScaleChangedDelegate = eventHandler;
                 this.m_aEventSinkHelpers.Add(tmp);
             }
@@ -553,9 +553,9 @@ namespace ecGraphOcx
                     this.Init();
                 }
                 tmp = new __ecGraph_SinkHelper();
-                int tmp1 = 0;
-                this.m_ConnectionPoint.Advise(tmp, out tmp1);
-                tmp.m_dwCookie = tmp1;
+                int cookie = 0;
+                this.m_ConnectionPoint.Advise(tmp, out cookie);
+                tmp.m_dwCookie = cookie;
                 tmp.m_GraphPositionChangedDelegate = eventHandler;
                 this.m_aEventSinkHelpers.Add(tmp);
             }
@@ -607,9 +607,9 @@ namespace ecGraphOcx
                     this.Init();
                 }
                 tmp = new __ecGraph_SinkHelper();
-                int tmp1 = 0;
-                this.m_ConnectionPoint.Advise(tmp, out tmp1);
-                tmp.m_dwCookie = tmp1;
+                int cookie = 0;
+                this.m_ConnectionPoint.Advise(tmp, out cookie);
+                tmp.m_dwCookie = cookie;
                 tmp.m_LegendPositionChangedDelegate = eventHandler;
                 this.m_aEventSinkHelpers.Add(tmp);
             }
@@ -661,9 +661,9 @@ namespace ecGraphOcx
                     this.Init();
                 }
                 tmp = new __ecGraph_SinkHelper();
-                int tmp1 = 0;
-                this.m_ConnectionPoint.Advise(tmp, out tmp1);
-                tmp.m_dwCookie = tmp1;
+                int cookie = 0;
+                this.m_ConnectionPoint.Advise(tmp, out cookie);
+                tmp.m_dwCookie = cookie;
                 tmp.m_ErrorMsgDelegate = eventHandler;
                 this.m_aEventSinkHelpers.Add(tmp);
             }
