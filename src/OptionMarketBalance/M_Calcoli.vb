@@ -451,36 +451,36 @@ Module M_Calcoli
     Public Sub Calcola_Ratio_Put_Call_e_Popola_Msf(ByVal N_SCAD As Integer)
 
         Dim i, s As Integer
-        Dim num_int_star, n_date As Integer
+        Dim num_int_strike, n_date As Integer
 
         Select Case N_SCAD
             Case 1
-                ' n_date, from cell (0,0,4), bounds the second index, and num_int_star, from cell
+                ' num_int_strike, from cell (0,0,4), bounds the second index, and n_date, from cell
                 ' (0,0,2), bounds the first. Totals and ratios are therefore per first-index
                 ' entry.
-                n_date = M_Variabili.O_SC1(0, 0, 4)
-                num_int_star = M_Variabili.O_SC1(0, 0, 2)
+                num_int_strike = M_Variabili.O_SC1(0, 0, 4)
+                n_date = M_Variabili.O_SC1(0, 0, 2)
             Case 2
-                n_date = M_Variabili.O_SC2(0, 0, 4)
-                num_int_star = M_Variabili.O_SC2(0, 0, 2)
+                num_int_strike = M_Variabili.O_SC2(0, 0, 4)
+                n_date = M_Variabili.O_SC2(0, 0, 2)
             Case 3
-                n_date = M_Variabili.O_SC3(0, 0, 4)
-                num_int_star = M_Variabili.O_SC3(0, 0, 2)
+                num_int_strike = M_Variabili.O_SC3(0, 0, 4)
+                n_date = M_Variabili.O_SC3(0, 0, 2)
             Case 4
-                n_date = M_Variabili.O_SC4(0, 0, 4)
-                num_int_star = M_Variabili.O_SC4(0, 0, 2)
+                num_int_strike = M_Variabili.O_SC4(0, 0, 4)
+                n_date = M_Variabili.O_SC4(0, 0, 2)
             Case Else
         End Select
 
         ' ReDim without Preserve zeroes the totals, so the += loops start from 0 each call and
         ' never accumulate across calls.
-        ReDim M_Variabili.OI_OPZ_TOT_C(num_int_star), M_Variabili.OI_OPZ_TOT_P(num_int_star), M_Variabili.OI_RATIO_PC(num_int_star)
-        ReDim M_Variabili.VOL_OPZ_TOT_C(num_int_star), M_Variabili.VOL_OPZ_TOT_P(num_int_star), M_Variabili.VOL_RATIO_PC(num_int_star)
+        ReDim M_Variabili.OI_OPZ_TOT_C(n_date), M_Variabili.OI_OPZ_TOT_P(n_date), M_Variabili.OI_RATIO_PC(n_date)
+        ReDim M_Variabili.VOL_OPZ_TOT_C(n_date), M_Variabili.VOL_OPZ_TOT_P(n_date), M_Variabili.VOL_RATIO_PC(n_date)
 
         Select Case N_SCAD
             Case 1
-                For i = 1 To num_int_star
-                    For s = 1 To n_date
+                For i = 1 To n_date
+                    For s = 1 To num_int_strike
                         M_Variabili.OI_OPZ_TOT_C(i) += M_Variabili.O_SC1(i, s, 1)
                         M_Variabili.OI_OPZ_TOT_P(i) += M_Variabili.O_SC1(i, s, 2)
                     Next
@@ -489,8 +489,8 @@ Module M_Calcoli
                     M_Variabili.OI_RATIO_PC(i) = M_Variabili.OI_OPZ_TOT_P(i) / M_Variabili.OI_OPZ_TOT_C(i)
                 Next
 
-                For i = 1 To num_int_star
-                    For s = 1 To n_date
+                For i = 1 To n_date
+                    For s = 1 To num_int_strike
                         M_Variabili.VOL_OPZ_TOT_C(i) += M_Variabili.O_SC1(i, s, 3)
                         M_Variabili.VOL_OPZ_TOT_P(i) += M_Variabili.O_SC1(i, s, 4)
                     Next
@@ -499,16 +499,16 @@ Module M_Calcoli
 
             Case 2
 
-                For i = 1 To num_int_star
-                    For s = 1 To n_date
+                For i = 1 To n_date
+                    For s = 1 To num_int_strike
                         M_Variabili.OI_OPZ_TOT_C(i) += M_Variabili.O_SC2(i, s, 1)
                         M_Variabili.OI_OPZ_TOT_P(i) += M_Variabili.O_SC2(i, s, 2)
                     Next
                     M_Variabili.OI_RATIO_PC(i) = M_Variabili.OI_OPZ_TOT_P(i) / M_Variabili.OI_OPZ_TOT_C(i)
                 Next
 
-                For i = 1 To num_int_star
-                    For s = 1 To n_date
+                For i = 1 To n_date
+                    For s = 1 To num_int_strike
                         M_Variabili.VOL_OPZ_TOT_C(i) += M_Variabili.O_SC2(i, s, 3)
                         M_Variabili.VOL_OPZ_TOT_P(i) += M_Variabili.O_SC2(i, s, 4)
                     Next
@@ -517,16 +517,16 @@ Module M_Calcoli
 
             Case 3
 
-                For i = 1 To num_int_star
-                    For s = 1 To n_date
+                For i = 1 To n_date
+                    For s = 1 To num_int_strike
                         M_Variabili.OI_OPZ_TOT_C(i) += M_Variabili.O_SC3(i, s, 1)
                         M_Variabili.OI_OPZ_TOT_P(i) += M_Variabili.O_SC3(i, s, 2)
                     Next
                     M_Variabili.OI_RATIO_PC(i) = M_Variabili.OI_OPZ_TOT_P(i) / M_Variabili.OI_OPZ_TOT_C(i)
                 Next
 
-                For i = 1 To num_int_star
-                    For s = 1 To n_date
+                For i = 1 To n_date
+                    For s = 1 To num_int_strike
                         M_Variabili.VOL_OPZ_TOT_C(i) += M_Variabili.O_SC3(i, s, 3)
                         M_Variabili.VOL_OPZ_TOT_P(i) += M_Variabili.O_SC3(i, s, 4)
                     Next
@@ -535,16 +535,16 @@ Module M_Calcoli
 
             Case 4
 
-                For i = 1 To num_int_star
-                    For s = 1 To n_date
+                For i = 1 To n_date
+                    For s = 1 To num_int_strike
                         M_Variabili.OI_OPZ_TOT_C(i) += M_Variabili.O_SC4(i, s, 1)
                         M_Variabili.OI_OPZ_TOT_P(i) += M_Variabili.O_SC4(i, s, 2)
                     Next
                     M_Variabili.OI_RATIO_PC(i) = M_Variabili.OI_OPZ_TOT_P(i) / M_Variabili.OI_OPZ_TOT_C(i)
                 Next
 
-                For i = 1 To num_int_star
-                    For s = 1 To n_date
+                For i = 1 To n_date
+                    For s = 1 To num_int_strike
                         M_Variabili.VOL_OPZ_TOT_C(i) += M_Variabili.O_SC4(i, s, 3)
                         M_Variabili.VOL_OPZ_TOT_P(i) += M_Variabili.O_SC4(i, s, 4)
                     Next
