@@ -24,17 +24,17 @@ Partial Public Class F_Base
             ' For a SOT_ATT outside 1 to 4 no case matches, and the label and tooltip keep their
             ' previous text. Case 4 shows the strike with one decimal, the others use CStr.
             Select Case SOT_ATT
-                Case Is = 1 : Lbl_CordOIOpz.Text = "Strike:" & CStr(X_GRAF_OI(VB.Int(Ascissa))) & "  OI:" & Format(Ordinata, "0")
-                Case Is = 2 : Lbl_CordOIOpz.Text = "Strike:" & CStr(X_GRAF_OI(VB.Int(Ascissa))) & "  OI.:" & Format(Ordinata, "0")
-                Case Is = 3 : Lbl_CordOIOpz.Text = "Strike:" & CStr(X_GRAF_OI(VB.Int(Ascissa))) & "  OI.:" & Format(Ordinata, "0")
+                Case Is = 1 : Lbl_CordOIOpz.Text = "Strike:" & X_GRAF_OI(VB.Int(Ascissa)) & "  OI:" & Format(Ordinata, "0")
+                Case Is = 2 : Lbl_CordOIOpz.Text = "Strike:" & X_GRAF_OI(VB.Int(Ascissa)) & "  OI.:" & Format(Ordinata, "0")
+                Case Is = 3 : Lbl_CordOIOpz.Text = "Strike:" & X_GRAF_OI(VB.Int(Ascissa)) & "  OI.:" & Format(Ordinata, "0")
                 Case Is = 4 : Lbl_CordOIOpz.Text = "Strike:" & Format(X_GRAF_OI(VB.Int(Ascissa)), "0.0") & "  OI:" & Format(Ordinata, "0")
             End Select
 
             Select Case SOT_ATT
-                Case Is = 1 : Graf_OI.SetTooltip("Strike:" & CStr(X_GRAF_OI(VB.Int(Ascissa))) & "  Put:" & CStr(Y_GRAF_OI_P(VB.Int(Ascissa))) & "  Call:" & CStr(Y_GRAF_OI_C(VB.Int(Ascissa))))
-                Case Is = 2 : Graf_OI.SetTooltip("Strike:" & CStr(X_GRAF_OI(VB.Int(Ascissa))) & "  Put:" & CStr(Y_GRAF_OI_P(VB.Int(Ascissa))) & "  Call:" & CStr(Y_GRAF_OI_C(VB.Int(Ascissa))))
-                Case Is = 3 : Graf_OI.SetTooltip("Strike:" & CStr(X_GRAF_OI(VB.Int(Ascissa))) & "  Put:" & CStr(Y_GRAF_OI_P(VB.Int(Ascissa))) & "  Call:" & CStr(Y_GRAF_OI_C(VB.Int(Ascissa))))
-                Case Is = 4 : Graf_OI.SetTooltip("Strike:" & Format(X_GRAF_OI(VB.Int(Ascissa)), "0.0") & "  Put:" & CStr(Y_GRAF_OI_P(VB.Int(Ascissa))) & "  Call:" & CStr(Y_GRAF_OI_C(VB.Int(Ascissa))))
+                Case Is = 1 : Graf_OI.SetTooltip("Strike:" & X_GRAF_OI(VB.Int(Ascissa)) & "  Put:" & Y_GRAF_OI_P(VB.Int(Ascissa)) & "  Call:" & Y_GRAF_OI_C(VB.Int(Ascissa)))
+                Case Is = 2 : Graf_OI.SetTooltip("Strike:" & X_GRAF_OI(VB.Int(Ascissa)) & "  Put:" & Y_GRAF_OI_P(VB.Int(Ascissa)) & "  Call:" & Y_GRAF_OI_C(VB.Int(Ascissa)))
+                Case Is = 3 : Graf_OI.SetTooltip("Strike:" & X_GRAF_OI(VB.Int(Ascissa)) & "  Put:" & Y_GRAF_OI_P(VB.Int(Ascissa)) & "  Call:" & Y_GRAF_OI_C(VB.Int(Ascissa)))
+                Case Is = 4 : Graf_OI.SetTooltip("Strike:" & Format(X_GRAF_OI(VB.Int(Ascissa)), "0.0") & "  Put:" & Y_GRAF_OI_P(VB.Int(Ascissa)) & "  Call:" & Y_GRAF_OI_C(VB.Int(Ascissa)))
             End Select
 
         Else
@@ -53,13 +53,13 @@ Partial Public Class F_Base
         ' 50, x = 49.3 reads element 50 and x = 50.1 is rejected.
         If VB.Int(Ascissa) > 0 And VB.Int(Ascissa) < UBound(X_GRAF_STOR) Then
             Select Case SOT_ATT
-                Case Is = 1, 2, 3 : Lbl_CordStor.Text = "Data:" & CStr(X_GRAF_STOR(VB.Int(Ascissa) + 1)) & "  Val.:" & Format(Ordinata, "0")
-                Case Is = 4 : Lbl_CordStor.Text = "Data:" & CStr(X_GRAF_STOR(VB.Int(Ascissa) + 1)) & "  Val.:" & Format(Ordinata, "0.00")
+                Case Is = 1, 2, 3 : Lbl_CordStor.Text = "Data:" & X_GRAF_STOR(VB.Int(Ascissa) + 1) & "  Val.:" & Format(Ordinata, "0")
+                Case Is = 4 : Lbl_CordStor.Text = "Data:" & X_GRAF_STOR(VB.Int(Ascissa) + 1) & "  Val.:" & Format(Ordinata, "0.00")
             End Select
 
             Select Case SOT_ATT
-                Case Is = 1, 2, 3 : Graf_Sott.SetTooltip("Data:" & CStr(X_GRAF_STOR(VB.Int(Ascissa) + 1)) & "  Close:" & Format(S_CLOSE(VB.Int(Ascissa) + 1), "0"))
-                Case Is = 4 : Graf_Sott.SetTooltip("Data:" & CStr(X_GRAF_STOR(VB.Int(Ascissa) + 1)) & "  Close:" & Format(S_CLOSE(VB.Int(Ascissa) + 1), "0.00"))
+                Case Is = 1, 2, 3 : Graf_Sott.SetTooltip("Data:" & X_GRAF_STOR(VB.Int(Ascissa) + 1) & "  Close:" & Format(S_CLOSE(VB.Int(Ascissa) + 1), "0"))
+                Case Is = 4 : Graf_Sott.SetTooltip("Data:" & X_GRAF_STOR(VB.Int(Ascissa) + 1) & "  Close:" & Format(S_CLOSE(VB.Int(Ascissa) + 1), "0.00"))
             End Select
 
         Else
@@ -77,8 +77,8 @@ Partial Public Class F_Base
         ' Same one-position offset as the history chart: element Int(x)+1 is read, so Int(x) must
         ' stay below UBound.
         If VB.Int(Ascissa) > 0 And VB.Int(Ascissa) < UBound(X_GRAF_OIFUT) Then
-            Lbl_CordOIFut.Text = "Data:" & CStr(X_GRAF_OIFUT(VB.Int(Ascissa) + 1)) & "  OI Fut.:" & Format(Ordinata, "0")
-            Graf_FutOI.SetTooltip("Data:" & CStr(X_GRAF_OIFUT(VB.Int(Ascissa) + 1)) & "  OI Fut.Scad.:" & CStr(Y_GRAF_OIFUT_SCAD(VB.Int(Ascissa) + 1)) & "  OI Fut.Tot.:" & CStr(Y_GRAF_OIFUT_TOT(VB.Int(Ascissa) + 1)))
+            Lbl_CordOIFut.Text = "Data:" & X_GRAF_OIFUT(VB.Int(Ascissa) + 1) & "  OI Fut.:" & Format(Ordinata, "0")
+            Graf_FutOI.SetTooltip("Data:" & X_GRAF_OIFUT(VB.Int(Ascissa) + 1) & "  OI Fut.Scad.:" & Y_GRAF_OIFUT_SCAD(VB.Int(Ascissa) + 1) & "  OI Fut.Tot.:" & Y_GRAF_OIFUT_TOT(VB.Int(Ascissa) + 1))
         Else
             Lbl_CordOIFut.Text = ""
         End If
@@ -95,9 +95,9 @@ Partial Public Class F_Base
         ' Indexed like the OI chart, with no offset, so the bound is inclusive.
         If VB.Int(Ascissa) > 0 And VB.Int(Ascissa) <= UBound(X_GRAF_STRAT) Then
             Select Case SOT_ATT
-                Case Is = 1 : Lbl_CordStrat.Text = "Strike:" & CStr(X_GRAF_STRAT(VB.Int(Ascissa))) & "  Val.:" & Format(Ordinata, "0.0")
-                Case Is = 2 : Lbl_CordStrat.Text = "Strike:" & CStr(X_GRAF_STRAT(VB.Int(Ascissa))) & "  Val.:" & Format(Ordinata, "0.0")
-                Case Is = 3 : Lbl_CordStrat.Text = "Strike:" & CStr(X_GRAF_STRAT(VB.Int(Ascissa))) & "  Val.:" & Format(Ordinata, "0.0")
+                Case Is = 1 : Lbl_CordStrat.Text = "Strike:" & X_GRAF_STRAT(VB.Int(Ascissa)) & "  Val.:" & Format(Ordinata, "0.0")
+                Case Is = 2 : Lbl_CordStrat.Text = "Strike:" & X_GRAF_STRAT(VB.Int(Ascissa)) & "  Val.:" & Format(Ordinata, "0.0")
+                Case Is = 3 : Lbl_CordStrat.Text = "Strike:" & X_GRAF_STRAT(VB.Int(Ascissa)) & "  Val.:" & Format(Ordinata, "0.0")
                 Case Is = 4 : Lbl_CordStrat.Text = "Strike:" & Format(X_GRAF_STRAT(VB.Int(Ascissa)), "0.0") & "  Val.:" & Format(Ordinata, "0.0")
             End Select
         Else
@@ -115,13 +115,13 @@ Partial Public Class F_Base
 
         ' One-position offset as in the history chart.
         If VB.Int(Ascissa) > 0 And VB.Int(Ascissa) < UBound(X_GRAF_OIRATIO) Then
-            Lbl_CordOIRatio.Text = "Data:" & CStr(X_GRAF_OIRATIO(VB.Int(Ascissa) + 1)) & "  Ratio:" & Format(Ordinata, "0.00")
+            Lbl_CordOIRatio.Text = "Data:" & X_GRAF_OIRATIO(VB.Int(Ascissa) + 1) & "  Ratio:" & Format(Ordinata, "0.00")
             ' Both tooltips read the same arrays. Only the captions switch between OI and volume,
             ' following Rad_RatioOiVol1.
             If Rad_RatioOiVol1.Checked Then
-                Graf_OIRatio.SetTooltip("Data:" & CStr(X_GRAF_OIRATIO(VB.Int(Ascissa) + 1)) & "  OI.R.P/C:" & Format(Y_GRAF_RATIO_PC(VB.Int(Ascissa) + 1), "0.0") & "  OI Tot.Call:" & CStr(Y_GRAF_OI_TOT_SCAD_C(VB.Int(Ascissa) + 1)) & "  OI Tot.Put:" & CStr(Y_GRAF_OI_TOT_SCAD_P(VB.Int(Ascissa) + 1)))
+                Graf_OIRatio.SetTooltip("Data:" & X_GRAF_OIRATIO(VB.Int(Ascissa) + 1) & "  OI.R.P/C:" & Format(Y_GRAF_RATIO_PC(VB.Int(Ascissa) + 1), "0.0") & "  OI Tot.Call:" & Y_GRAF_OI_TOT_SCAD_C(VB.Int(Ascissa) + 1) & "  OI Tot.Put:" & Y_GRAF_OI_TOT_SCAD_P(VB.Int(Ascissa) + 1))
             Else
-                Graf_OIRatio.SetTooltip("Data:" & CStr(X_GRAF_OIRATIO(VB.Int(Ascissa) + 1)) & "  Vol.R.P/C:" & Format(Y_GRAF_RATIO_PC(VB.Int(Ascissa) + 1), "0.0") & "  Vol.Tot.Call:" & CStr(Y_GRAF_OI_TOT_SCAD_C(VB.Int(Ascissa) + 1)) & "  Vol.Tot.Put:" & CStr(Y_GRAF_OI_TOT_SCAD_P(VB.Int(Ascissa) + 1)))
+                Graf_OIRatio.SetTooltip("Data:" & X_GRAF_OIRATIO(VB.Int(Ascissa) + 1) & "  Vol.R.P/C:" & Format(Y_GRAF_RATIO_PC(VB.Int(Ascissa) + 1), "0.0") & "  Vol.Tot.Call:" & Y_GRAF_OI_TOT_SCAD_C(VB.Int(Ascissa) + 1) & "  Vol.Tot.Put:" & Y_GRAF_OI_TOT_SCAD_P(VB.Int(Ascissa) + 1))
             End If
         Else
             Lbl_CordOIRatio.Text = ""
