@@ -222,7 +222,7 @@ Partial Public Class F_Base
     Private Sub Graf_Smile_MouseMoveEvent(ByVal sender As Object, ByVal e As AxecGraphOcx.__ecGraph_MouseMoveEvent) Handles Graf_Smile.MouseMoveEvent
         Dim x As Double = e.x
         Dim y As Double = e.y
-        Dim Indice_In, Indice_Sup As String
+        Dim Data_Inf, Data_Sup As String
 
 
         Lbl_CordSmile.BringToFront()
@@ -241,29 +241,29 @@ Partial Public Class F_Base
                     Lbl_CordSmile.Text = "Strike:" & Format(X_GRAF_SMILE(Int(x)), "0.0") & "  Vol.:" & Format(y, "0.00" & "%")
             End Select
 
-            Indice_In = ""
-            Indice_Sup = ""
+            Data_Inf = ""
+            Data_Sup = ""
 
             ' Only expiries 1 to 3 have a case; for expiry 4 both dates stay empty.
             Select Case SCAD_ATT
                 Case 1
-                    Indice_In = O_SC1(GG_INF_ATT, 0, 1)
-                    Indice_Sup = O_SC1(GG_SUP_ATT, 0, 1)
+                    Data_Inf = O_SC1(GG_INF_ATT, 0, 1)
+                    Data_Sup = O_SC1(GG_SUP_ATT, 0, 1)
                 Case 2
-                    Indice_In = O_SC2(GG_INF_ATT, 0, 1)
-                    Indice_Sup = O_SC2(GG_SUP_ATT, 0, 1)
+                    Data_Inf = O_SC2(GG_INF_ATT, 0, 1)
+                    Data_Sup = O_SC2(GG_SUP_ATT, 0, 1)
                 Case 3
-                    Indice_In = O_SC3(GG_INF_ATT, 0, 1)
-                    Indice_Sup = O_SC3(GG_SUP_ATT, 0, 1)
+                    Data_Inf = O_SC3(GG_INF_ATT, 0, 1)
+                    Data_Sup = O_SC3(GG_SUP_ATT, 0, 1)
             End Select
 
             Select Case SOT_ATT
                 Case 1, 2, 3
-                    Graf_Smile.SetTooltip("Strike:" & X_GRAF_SMILE(Int(x)) & "  Vol." & Indice_In & ": " & Format(Y_GRAF_SMILE_INF(Int(x)), "0.0" & "%") & _
-                                          "  Vol." & Indice_Sup & ": " & Format(Y_GRAF_SMILE_SUP(Int(x)), "0.0" & "%"))
+                    Graf_Smile.SetTooltip("Strike:" & X_GRAF_SMILE(Int(x)) & "  Vol." & Data_Inf & ": " & Format(Y_GRAF_SMILE_INF(Int(x)), "0.0" & "%") & _
+                                          "  Vol." & Data_Sup & ": " & Format(Y_GRAF_SMILE_SUP(Int(x)), "0.0" & "%"))
                 Case 4
-                    Graf_Smile.SetTooltip("Strike:" & Format(X_GRAF_SMILE(Int(x)), "0.0") & "  Vol." & Indice_In & ": " & Format(Y_GRAF_SMILE_INF(Int(x)), "0.0 " & "%") & _
-                                          "  Vol." & Indice_Sup & ": " & Format(Y_GRAF_SMILE_SUP(Int(x)), "0.0" & "%"))
+                    Graf_Smile.SetTooltip("Strike:" & Format(X_GRAF_SMILE(Int(x)), "0.0") & "  Vol." & Data_Inf & ": " & Format(Y_GRAF_SMILE_INF(Int(x)), "0.0 " & "%") & _
+                                          "  Vol." & Data_Sup & ": " & Format(Y_GRAF_SMILE_SUP(Int(x)), "0.0" & "%"))
             End Select
 
         Else
