@@ -563,7 +563,7 @@ Module M_Calcoli
 
         Dim single_strike(0), ripartiz_parz_oi_p(0), ripartiz_parz_oi_C(0), ripartiz_oi_p(0), ripartiz_oi_C(0) As Double
         Dim somma_oi_call, somma_oi_put As Double
-        Dim i, j, num_int_strike As Integer
+        Dim i, num_int_strike As Integer
 
         '4.13 Ripartizione OI
         'A Prende in input num_int_strike, ripartiz_parz_oi_P(), ripartiz_parz_oi_C()

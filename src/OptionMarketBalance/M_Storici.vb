@@ -28,7 +28,6 @@ Errore:
         Kill(Application.StartupPath & "\" & CD_ARCHIVI & "\" & NOME_ZIP)
         Exit Sub
 ERR1:
-        Dim NUM_ERRORE = Err.Number
         Beep()
         Dim SCELTA As DialogResult
 
@@ -103,7 +102,6 @@ ERR1:
         Dim CAMPO_FATT As Boolean
         Dim TEMP_STR As String = ""
         Dim CONT_RIGHE As Integer = 1
-        Dim TEMP_ARRAY As String = ""
         Dim arraytot
         Dim filestr As String = ""
         filestr = Application.StartupPath & "\" & CD_ARCHIVI & "\" & NOME_FILE_SCAD(N_SCAD)
