@@ -41,7 +41,7 @@ Module M_Grafici
 
         If ZOOM Then SPESSORE = 2
         GRAF.NewDataSet(LEGENDA)
-        GRAF.DataLine(COLORE, SPESSORE, CShort(1))
+        GRAF.DataLine(COLORE, SPESSORE, 1)
         If BARRE Then GRAF.SymbolStyle(-3, -1, COLORE, -1, -1, False, 0, False, False, True, 0, False, "", -1)
     End Sub
 
