@@ -171,8 +171,7 @@ namespace AxecGraphOcx {
                     // Combine returns the value itself when the snapshot is null, so the first
                     // subscriber needs no special case. A null value leaves the snapshot
                     // unchanged.
-                    System.Delegate combinedHandler = System.Delegate.Combine(prevHandler, value);
-                    newHandler = (__ecGraph_ClickEventHandler)combinedHandler;
+                    newHandler = (__ecGraph_ClickEventHandler)System.Delegate.Combine(prevHandler, value);
                     newHandler = System.Threading.Interlocked.CompareExchange(ref this.onClickEventHandler, newHandler, prevHandler);
                 }
                 while ((newHandler != prevHandler));
@@ -187,8 +186,7 @@ namespace AxecGraphOcx {
                     prevHandler = newHandler;
                     // Removing the only subscriber yields null, which is what the Raise methods
                     // test for.
-                    System.Delegate removeFromCombinedHandler = System.Delegate.Remove(prevHandler, value);
-                    newHandler = (__ecGraph_ClickEventHandler)removeFromCombinedHandler;
+                    newHandler = (__ecGraph_ClickEventHandler)System.Delegate.Remove(prevHandler, value);
                     newHandler = System.Threading.Interlocked.CompareExchange(ref this.onClickEventHandler, newHandler, prevHandler);
                 }
                 while ((newHandler != prevHandler));
@@ -205,8 +203,7 @@ namespace AxecGraphOcx {
                 __ecGraph_DblClickEventHandler newHandler = this.onDblClickEventHandler;
                 do {
                     prevHandler = newHandler;
-                    System.Delegate combinedHandler = System.Delegate.Combine(prevHandler, value);
-                    newHandler = (__ecGraph_DblClickEventHandler)combinedHandler;
+                    newHandler = (__ecGraph_DblClickEventHandler)System.Delegate.Combine(prevHandler, value);
                     newHandler = System.Threading.Interlocked.CompareExchange(ref this.onDblClickEventHandler, newHandler, prevHandler);
                 }
                 while ((newHandler != prevHandler));
@@ -216,8 +213,7 @@ namespace AxecGraphOcx {
                 __ecGraph_DblClickEventHandler newHandler = this.onDblClickEventHandler;
                 do {
                     prevHandler = newHandler;
-                    System.Delegate removeFromCombinedHandler = System.Delegate.Remove(prevHandler, value);
-                    newHandler = (__ecGraph_DblClickEventHandler)removeFromCombinedHandler;
+                    newHandler = (__ecGraph_DblClickEventHandler)System.Delegate.Remove(prevHandler, value);
                     newHandler = System.Threading.Interlocked.CompareExchange(ref this.onDblClickEventHandler, newHandler, prevHandler);
                 }
                 while ((newHandler != prevHandler));
@@ -234,8 +230,7 @@ namespace AxecGraphOcx {
                 __ecGraph_MouseMoveEventHandler newHandler = this.onMouseMoveEventHandler;
                 do {
                     prevHandler = newHandler;
-                    System.Delegate combinedHandler = System.Delegate.Combine(prevHandler, value);
-                    newHandler = (__ecGraph_MouseMoveEventHandler)combinedHandler;
+                    newHandler = (__ecGraph_MouseMoveEventHandler)System.Delegate.Combine(prevHandler, value);
                     newHandler = System.Threading.Interlocked.CompareExchange(ref this.onMouseMoveEventHandler, newHandler, prevHandler);
                 }
                 while ((newHandler != prevHandler));
@@ -245,8 +240,7 @@ namespace AxecGraphOcx {
                 __ecGraph_MouseMoveEventHandler newHandler = this.onMouseMoveEventHandler;
                 do {
                     prevHandler = newHandler;
-                    System.Delegate removeFromCombinedHandler = System.Delegate.Remove(prevHandler, value);
-                    newHandler = (__ecGraph_MouseMoveEventHandler)removeFromCombinedHandler;
+                    newHandler = (__ecGraph_MouseMoveEventHandler)System.Delegate.Remove(prevHandler, value);
                     newHandler = System.Threading.Interlocked.CompareExchange(ref this.onMouseMoveEventHandler, newHandler, prevHandler);
                 }
                 while ((newHandler != prevHandler));
@@ -262,8 +256,7 @@ namespace AxecGraphOcx {
                 __ecGraph_KeyPressEventHandler newHandler = this.onKeyPressEventHandler;
                 do {
                     prevHandler = newHandler;
-                    System.Delegate combinedHandler = System.Delegate.Combine(prevHandler, value);
-                    newHandler = (__ecGraph_KeyPressEventHandler)combinedHandler;
+                    newHandler = (__ecGraph_KeyPressEventHandler)System.Delegate.Combine(prevHandler, value);
                     newHandler = System.Threading.Interlocked.CompareExchange(ref this.onKeyPressEventHandler, newHandler, prevHandler);
                 }
                 while ((newHandler != prevHandler));
@@ -273,8 +266,7 @@ namespace AxecGraphOcx {
                 __ecGraph_KeyPressEventHandler newHandler = this.onKeyPressEventHandler;
                 do {
                     prevHandler = newHandler;
-                    System.Delegate removeFromCombinedHandler = System.Delegate.Remove(prevHandler, value);
-                    newHandler = (__ecGraph_KeyPressEventHandler)removeFromCombinedHandler;
+                    newHandler = (__ecGraph_KeyPressEventHandler)System.Delegate.Remove(prevHandler, value);
                     newHandler = System.Threading.Interlocked.CompareExchange(ref this.onKeyPressEventHandler, newHandler, prevHandler);
                 }
                 while ((newHandler != prevHandler));
@@ -291,8 +283,7 @@ namespace AxecGraphOcx {
                 System.EventHandler newHandler = this.onNewGraphInFrontEventHandler;
                 do {
                     prevHandler = newHandler;
-                    System.Delegate combinedHandler = System.Delegate.Combine(prevHandler, value);
-                    newHandler = (System.EventHandler)combinedHandler;
+                    newHandler = (System.EventHandler)System.Delegate.Combine(prevHandler, value);
                     newHandler = System.Threading.Interlocked.CompareExchange(ref this.onNewGraphInFrontEventHandler, newHandler, prevHandler);
                 }
                 while ((newHandler != prevHandler));
@@ -302,8 +293,7 @@ namespace AxecGraphOcx {
                 System.EventHandler newHandler = this.onNewGraphInFrontEventHandler;
                 do {
                     prevHandler = newHandler;
-                    System.Delegate removeFromCombinedHandler = System.Delegate.Remove(prevHandler, value);
-                    newHandler = (System.EventHandler)removeFromCombinedHandler;
+                    newHandler = (System.EventHandler)System.Delegate.Remove(prevHandler, value);
                     newHandler = System.Threading.Interlocked.CompareExchange(ref this.onNewGraphInFrontEventHandler, newHandler, prevHandler);
                 }
                 while ((newHandler != prevHandler));
@@ -316,8 +306,7 @@ namespace AxecGraphOcx {
                 System.EventHandler newHandler = this.onGraphScaleChangedEventHandler;
                 do {
                     prevHandler = newHandler;
-                    System.Delegate combinedHandler = System.Delegate.Combine(prevHandler, value);
-                    newHandler = (System.EventHandler)combinedHandler;
+                    newHandler = (System.EventHandler)System.Delegate.Combine(prevHandler, value);
                     newHandler = System.Threading.Interlocked.CompareExchange(ref this.onGraphScaleChangedEventHandler, newHandler, prevHandler);
                 }
                 while ((newHandler != prevHandler));
@@ -327,8 +316,7 @@ namespace AxecGraphOcx {
                 System.EventHandler newHandler = this.onGraphScaleChangedEventHandler;
                 do {
                     prevHandler = newHandler;
-                    System.Delegate removeFromCombinedHandler = System.Delegate.Remove(prevHandler, value);
-                    newHandler = (System.EventHandler)removeFromCombinedHandler;
+                    newHandler = (System.EventHandler)System.Delegate.Remove(prevHandler, value);
                     newHandler = System.Threading.Interlocked.CompareExchange(ref this.onGraphScaleChangedEventHandler, newHandler, prevHandler);
                 }
                 while ((newHandler != prevHandler));
@@ -341,8 +329,7 @@ namespace AxecGraphOcx {
                 System.EventHandler newHandler = this.onGraphPositionChangedEventHandler;
                 do {
                     prevHandler = newHandler;
-                    System.Delegate combinedHandler = System.Delegate.Combine(prevHandler, value);
-                    newHandler = (System.EventHandler)combinedHandler;
+                    newHandler = (System.EventHandler)System.Delegate.Combine(prevHandler, value);
                     newHandler = System.Threading.Interlocked.CompareExchange(ref this.onGraphPositionChangedEventHandler, newHandler, prevHandler);
                 }
                 while ((newHandler != prevHandler));
@@ -352,8 +339,7 @@ namespace AxecGraphOcx {
                 System.EventHandler newHandler = this.onGraphPositionChangedEventHandler;
                 do {
                     prevHandler = newHandler;
-                    System.Delegate removeFromCombinedHandler = System.Delegate.Remove(prevHandler, value);
-                    newHandler = (System.EventHandler)removeFromCombinedHandler;
+                    newHandler = (System.EventHandler)System.Delegate.Remove(prevHandler, value);
                     newHandler = System.Threading.Interlocked.CompareExchange(ref this.onGraphPositionChangedEventHandler, newHandler, prevHandler);
                 }
                 while ((newHandler != prevHandler));
@@ -366,8 +352,7 @@ namespace AxecGraphOcx {
                 System.EventHandler newHandler = this.onLegendPositionChangedEventHandler;
                 do {
                     prevHandler = newHandler;
-                    System.Delegate combinedHandler = System.Delegate.Combine(prevHandler, value);
-                    newHandler = (System.EventHandler)combinedHandler;
+                    newHandler = (System.EventHandler)System.Delegate.Combine(prevHandler, value);
                     newHandler = System.Threading.Interlocked.CompareExchange(ref this.onLegendPositionChangedEventHandler, newHandler, prevHandler);
                 }
                 while ((newHandler != prevHandler));
@@ -377,8 +362,7 @@ namespace AxecGraphOcx {
                 System.EventHandler newHandler = this.onLegendPositionChangedEventHandler;
                 do {
                     prevHandler = newHandler;
-                    System.Delegate removeFromCombinedHandler = System.Delegate.Remove(prevHandler, value);
-                    newHandler = (System.EventHandler)removeFromCombinedHandler;
+                    newHandler = (System.EventHandler)System.Delegate.Remove(prevHandler, value);
                     newHandler = System.Threading.Interlocked.CompareExchange(ref this.onLegendPositionChangedEventHandler, newHandler, prevHandler);
                 }
                 while ((newHandler != prevHandler));
@@ -395,8 +379,7 @@ namespace AxecGraphOcx {
                 __ecGraph_ErrorMsgEventHandler newHandler = this.onErrorMsgEventHandler;
                 do {
                     prevHandler = newHandler;
-                    System.Delegate combinedHandler = System.Delegate.Combine(prevHandler, value);
-                    newHandler = (__ecGraph_ErrorMsgEventHandler)combinedHandler;
+                    newHandler = (__ecGraph_ErrorMsgEventHandler)System.Delegate.Combine(prevHandler, value);
                     newHandler = System.Threading.Interlocked.CompareExchange(ref this.onErrorMsgEventHandler, newHandler, prevHandler);
                 }
                 while ((newHandler != prevHandler));
@@ -406,8 +389,7 @@ namespace AxecGraphOcx {
                 __ecGraph_ErrorMsgEventHandler newHandler = this.onErrorMsgEventHandler;
                 do {
                     prevHandler = newHandler;
-                    System.Delegate removeFromCombinedHandler = System.Delegate.Remove(prevHandler, value);
-                    newHandler = (__ecGraph_ErrorMsgEventHandler)removeFromCombinedHandler;
+                    newHandler = (__ecGraph_ErrorMsgEventHandler)System.Delegate.Remove(prevHandler, value);
                     newHandler = System.Threading.Interlocked.CompareExchange(ref this.onErrorMsgEventHandler, newHandler, prevHandler);
                 }
                 while ((newHandler != prevHandler));
