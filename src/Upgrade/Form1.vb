@@ -107,12 +107,12 @@ NOUNZIP:
 
     End Sub
 
-    Public Sub RITARDO(ByVal RITARDO As Integer)
+    Public Sub RITARDO(ByVal TIME_RITARDO As Integer)
 
         Dim tempo As DateTime = Now
         Do
             Application.DoEvents()
-        Loop Until (Now - tempo).TotalMilliseconds > RITARDO
+        Loop Until (Now - tempo).TotalMilliseconds > TIME_RITARDO
 
     End Sub
 End Class
