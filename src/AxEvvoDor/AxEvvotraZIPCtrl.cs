@@ -67,7 +67,7 @@ namespace AxEvvoDor
             {
                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Password", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
             }
-            return (string) ocx.Password;
+            return ocx.Password;
          }
          set
          {
@@ -93,7 +93,7 @@ namespace AxEvvoDor
             {
                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BasePath", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
             }
-            return (string) ocx.BasePath;
+            return ocx.BasePath;
          }
          set
          {
@@ -119,7 +119,7 @@ namespace AxEvvoDor
             {
                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CompressionLevel", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
             }
-            return (int) ocx.CompressionLevel;
+            return ocx.CompressionLevel;
          }
          // The value is passed to the control unchanged. This wrapper does no range check, so any
          // rejection of an out-of-range level comes from the control.
@@ -141,7 +141,7 @@ namespace AxEvvoDor
       [DispId(4)]
       public virtual int ProcessSubfolders
       {
-         // The control declares this as an int rather than a bool. The getter casts the control's
+         // The control declares this as an int rather than a bool. The getter returns the control's
          // value, and the setter passes the caller's value straight through.
          get
          {
@@ -149,7 +149,7 @@ namespace AxEvvoDor
             {
                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ProcessSubfolders", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
             }
-            return (int) ocx.ProcessSubfolders;
+            return ocx.ProcessSubfolders;
          }
          set
          {
@@ -176,7 +176,7 @@ namespace AxEvvoDor
             {
                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PreservePaths", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
             }
-            return (int) ocx.PreservePaths;
+            return ocx.PreservePaths;
          }
          set
          {
@@ -204,7 +204,7 @@ namespace AxEvvoDor
                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GlobalComment", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
             }
             // Read-only in this wrapper. Write it with SetGlobalComment.
-            return (string) ocx.GlobalComment;
+            return ocx.GlobalComment;
          }
       }
       // ************************************************************
@@ -225,7 +225,7 @@ namespace AxEvvoDor
             // The control reports the count as a double, so it is not bounded by Int32.MaxValue
             // (2,147,483,647). A double holds whole numbers exactly up to 2^53, so casting to long
             // keeps every count, while casting to int cannot represent values above that bound.
-            return (double) ocx.FileCount;
+            return ocx.FileCount;
          }
       }
       // ************************************************************
@@ -243,7 +243,7 @@ namespace AxEvvoDor
             {
                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LastError", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
             }
-            return (int) ocx.LastError;
+            return ocx.LastError;
          }
       }
       // ************************************************************
@@ -261,7 +261,7 @@ namespace AxEvvoDor
             {
                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("VolumeSize", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
             }
-            return (int) ocx.VolumeSize;
+            return ocx.VolumeSize;
          }
          // No range check happens here. The int goes to the control as given, so any limit on
          // volume size is enforced there, if at all.
@@ -289,7 +289,7 @@ namespace AxEvvoDor
             {
                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FilesProcessed", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
             }
-            return (int) ocx.FilesProcessed;
+            return ocx.FilesProcessed;
          }
       }
       // ************************************************************
@@ -307,7 +307,7 @@ namespace AxEvvoDor
             {
                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Version", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
             }
-            return (string) ocx.Version;
+            return ocx.Version;
          }
       }
       // ************************************************************
@@ -326,7 +326,7 @@ namespace AxEvvoDor
             {
                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ExclusiveMode", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
             }
-            return (int) ocx.ExclusiveMode;
+            return ocx.ExclusiveMode;
          }
          set
          {
@@ -353,7 +353,7 @@ namespace AxEvvoDor
             {
                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("OverwriteFiles", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
             }
-            return (int) ocx.OverwriteFiles;
+            return ocx.OverwriteFiles;
          }
          set
          {
@@ -373,7 +373,7 @@ namespace AxEvvoDor
       [DispId(41)]
       public virtual EvvoDor.enumEncMethod EncryptionMethod
       {
-         // Typed as the library's enumEncMethod. The getter casts the control's value back to that
+         // Typed as the library's enumEncMethod. The getter returns the control's value as that
          // enum.
          get
          {
@@ -381,7 +381,7 @@ namespace AxEvvoDor
             {
                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EncryptionMethod", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
             }
-            return (EvvoDor.enumEncMethod) ocx.EncryptionMethod;
+            return ocx.EncryptionMethod;
          }
          set
          {
@@ -545,9 +545,7 @@ namespace AxEvvoDor
          {
             throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BrowseForFolder", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
          }
-         string _ret_val_ = default(string);
-         _ret_val_ = (string) ocx.BrowseForFolder(title, startupDir);
-         return _ret_val_;
+         return ocx.BrowseForFolder(title, startupDir);
       }
       // ************************************************************
       public virtual void  ExtractToMemoryArray(int index)
@@ -589,9 +587,7 @@ namespace AxEvvoDor
          {
             throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_SavedFilename", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
          }
-         string _ret_val_ = default(string);
-         _ret_val_ = (string) ocx.get_SavedFilename(index);
-         return _ret_val_;
+         return ocx.get_SavedFilename(index);
       }
       // ************************************************************
       public virtual double  get_SavedFileSize(int index)
@@ -602,9 +598,7 @@ namespace AxEvvoDor
          {
             throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_SavedFileSize", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
          }
-         double _ret_val_ = default(double);
-         _ret_val_ = (double)ocx.get_SavedFileSize(index);
-         return _ret_val_;
+         return ocx.get_SavedFileSize(index);
       }
       // ************************************************************
       public virtual void  Close()
@@ -624,9 +618,7 @@ namespace AxEvvoDor
          {
             throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_Filename", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
          }
-         string _ret_val_ = default(string);
-         _ret_val_ = (string) ocx.get_Filename(rec);
-         return _ret_val_;
+         return ocx.get_Filename(rec);
       }
       // ************************************************************
       public virtual void  TestFile(int index)
@@ -645,9 +637,7 @@ namespace AxEvvoDor
          {
             throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_FileAttribute", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
          }
-         int _ret_val_ = default(int);
-         _ret_val_ = (int) ocx.get_FileAttribute(rec);
-         return _ret_val_;
+         return ocx.get_FileAttribute(rec);
       }
       // ************************************************************
       public virtual void  ExtractToMemory(int index)
@@ -667,9 +657,7 @@ namespace AxEvvoDor
          }
          // The size is a double so entries over 2 GB still fit. For example, a 3 GB entry is
          // 3,221,225,472 bytes, which is beyond Int32.MaxValue but exact as a double.
-         double _ret_val_ = default(double);
-         _ret_val_ = (double)ocx.get_FileSize(rec);
-         return _ret_val_;
+         return ocx.get_FileSize(rec);
       }
       // ************************************************************
       public virtual double  get_FileSizeZ(int rec)
@@ -679,9 +667,7 @@ namespace AxEvvoDor
             throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_FileSizeZ", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
          }
          // Same double range as get_FileSize, so large entries are not truncated.
-         double _ret_val_ = default(double);
-         _ret_val_ = (double)ocx.get_FileSizeZ(rec);
-         return _ret_val_;
+         return ocx.get_FileSizeZ(rec);
       }
       // ************************************************************
       public virtual System.DateTime  get_FileDate(int rec)
@@ -690,9 +676,7 @@ namespace AxEvvoDor
          {
             throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_FileDate", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
          }
-         System.DateTime _ret_val_ = System.DateTime.Now;
-         _ret_val_ = (System.DateTime) ocx.get_FileDate(rec);
-         return _ret_val_;
+         return ocx.get_FileDate(rec);
       }
       // ************************************************************
       public virtual void  OpenZip(string filename)
@@ -737,9 +721,7 @@ namespace AxEvvoDor
          {
             throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_FileComment", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
          }
-         string _ret_val_ = default(string);
-         _ret_val_ = (string) ocx.get_FileComment(rec);
-         return _ret_val_;
+         return ocx.get_FileComment(rec);
       }
       // ************************************************************
       public virtual int  get_IsCrypted(int rec)
@@ -748,9 +730,7 @@ namespace AxEvvoDor
          {
             throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_IsCrypted", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
          }
-         int _ret_val_ = default(int);
-         _ret_val_ = (int) ocx.get_IsCrypted(rec);
-         return _ret_val_;
+         return ocx.get_IsCrypted(rec);
       }
       // ************************************************************
       public virtual void  MakeSFX(string exename, string zipname, string iconFile)
