@@ -399,46 +399,41 @@ namespace AxecGraphOcx {
         /// <summary>
         /// These get_ methods are plain methods, not properties, because the control exposes these
         /// values with a form this wrapper does not map to .NET properties. Each one is a read-only
-        /// pass-through with a cast to the declared type.
+        /// pass-through.
         /// </summary>
         public virtual float get_GraphHeight() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphHeight", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_GraphHeight()));
-            return retVal;
+            return this.ocx.get_GraphHeight();
         }
         
         public virtual float get_BorderLeft() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BorderLeft", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_BorderLeft()));
-            return retVal;
+            return this.ocx.get_BorderLeft();
         }
         
         public virtual float get_BorderRight() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BorderRight", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_BorderRight()));
-            return retVal;
+            return this.ocx.get_BorderRight();
         }
         
         public virtual float get_BorderTop() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BorderTop", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_BorderTop()));
-            return retVal;
+            return this.ocx.get_BorderTop();
         }
         
         public virtual float get_BorderBottom() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BorderBottom", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_BorderBottom()));
-            return retVal;
+            return this.ocx.get_BorderBottom();
         }
         
         /// <summary>
@@ -627,15 +622,11 @@ namespace AxecGraphOcx {
             this.ocx.SetSelectedGraph(ref graphIndex);
         }
         
-        /// <summary>
-        /// The cast narrows the control's return value to short.
-        /// </summary>
         public virtual short GetSelectedGraph() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetSelectedGraph", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.GetSelectedGraph()));
-            return retVal;
+            return this.ocx.GetSelectedGraph();
         }
         
         /// <summary>
@@ -691,896 +682,784 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataTextY", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            double retVal =  ((double)(this.ocx.get_DataTextY()));
-            return retVal;
+            return this.ocx.get_DataTextY();
         }
         
         public virtual byte get_DataTextOri() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataTextOri", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            byte retVal =  ((byte)(this.ocx.get_DataTextOri()));
-            return retVal;
+            return this.ocx.get_DataTextOri();
         }
         
         public virtual string get_DataTextFont() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataTextFont", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string retVal =  ((string)(this.ocx.get_DataTextFont()));
-            return retVal;
+            return this.ocx.get_DataTextFont();
         }
         
         public virtual int get_DataTextColor() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataTextColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_DataTextColor()));
-            return retVal;
+            return this.ocx.get_DataTextColor();
         }
         
         public virtual short get_DataTextAngle() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataTextAngle", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.get_DataTextAngle()));
-            return retVal;
+            return this.ocx.get_DataTextAngle();
         }
         
         public virtual bool get_DataTextPercent() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataTextPercent", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_DataTextPercent()));
-            return retVal;
+            return this.ocx.get_DataTextPercent();
         }
         
         public virtual float get_PlotLeftMargin() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PlotLeftMargin", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_PlotLeftMargin()));
-            return retVal;
+            return this.ocx.get_PlotLeftMargin();
         }
         
         public virtual float get_PlotBottomMargin() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PlotBottomMargin", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_PlotBottomMargin()));
-            return retVal;
+            return this.ocx.get_PlotBottomMargin();
         }
         
         public virtual float get_PlotTopMargin() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PlotTopMargin", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_PlotTopMargin()));
-            return retVal;
+            return this.ocx.get_PlotTopMargin();
         }
         
         public virtual float get_PlotRightMargin() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PlotRightMargin", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_PlotRightMargin()));
-            return retVal;
+            return this.ocx.get_PlotRightMargin();
         }
         
         public virtual bool get_GraphWholePage() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphWholePage", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_GraphWholePage()));
-            return retVal;
+            return this.ocx.get_GraphWholePage();
         }
         
         public virtual float get_GraphLeft() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphLeft", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_GraphLeft()));
-            return retVal;
+            return this.ocx.get_GraphLeft();
         }
         
         public virtual float get_GraphTop() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphTop", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_GraphTop()));
-            return retVal;
+            return this.ocx.get_GraphTop();
         }
         
         public virtual float get_GraphWidth() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphWidth", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_GraphWidth()));
-            return retVal;
+            return this.ocx.get_GraphWidth();
         }
         
         public virtual double get_MathFuncX1() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_MathFuncX1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            double retVal =  ((double)(this.ocx.get_MathFuncX1()));
-            return retVal;
+            return this.ocx.get_MathFuncX1();
         }
         
         public virtual double get_MathFuncX2() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_MathFuncX2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            double retVal =  ((double)(this.ocx.get_MathFuncX2()));
-            return retVal;
+            return this.ocx.get_MathFuncX2();
         }
         
         public virtual int get_BarShadowColor() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BarShadowColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_BarShadowColor()));
-            return retVal;
+            return this.ocx.get_BarShadowColor();
         }
         
         public virtual bool get_BarShadow() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BarShadow", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_BarShadow()));
-            return retVal;
+            return this.ocx.get_BarShadow();
         }
         
         public virtual bool get_BarHoriz() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BarHoriz", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_BarHoriz()));
-            return retVal;
+            return this.ocx.get_BarHoriz();
         }
         
         public virtual bool get_Bar3D() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_Bar3D", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_Bar3D()));
-            return retVal;
+            return this.ocx.get_Bar3D();
         }
         
         public virtual bool get_BarStacked() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BarStacked", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_BarStacked()));
-            return retVal;
+            return this.ocx.get_BarStacked();
         }
         
         public virtual bool get_BarBase() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BarBase", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_BarBase()));
-            return retVal;
+            return this.ocx.get_BarBase();
         }
         
         public virtual double get_BarBaseValue() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BarBaseValue", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            double retVal =  ((double)(this.ocx.get_BarBaseValue()));
-            return retVal;
+            return this.ocx.get_BarBaseValue();
         }
         
         public virtual float get_BarOffset() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BarOffset", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_BarOffset()));
-            return retVal;
+            return this.ocx.get_BarOffset();
         }
         
         public virtual bool get_ShowErrorBar() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_ShowErrorBar", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_ShowErrorBar()));
-            return retVal;
+            return this.ocx.get_ShowErrorBar();
         }
         
         public virtual int get_ErrorBarColor() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_ErrorBarColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_ErrorBarColor()));
-            return retVal;
+            return this.ocx.get_ErrorBarColor();
         }
         
         public virtual string get_DataText() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataText", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string retVal =  ((string)(this.ocx.get_DataText()));
-            return retVal;
+            return this.ocx.get_DataText();
         }
         
         public virtual double get_DataTextX() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataTextX", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            double retVal =  ((double)(this.ocx.get_DataTextX()));
-            return retVal;
+            return this.ocx.get_DataTextX();
         }
         
         public virtual int get_PageTransparent() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PageTransparent", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_PageTransparent()));
-            return retVal;
+            return this.ocx.get_PageTransparent();
         }
         
         public virtual string get_DataLegend() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataLegend", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string retVal =  ((string)(this.ocx.get_DataLegend()));
-            return retVal;
+            return this.ocx.get_DataLegend();
         }
         
         public virtual bool get_DataInLegendTable() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataInLegendTable", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_DataInLegendTable()));
-            return retVal;
+            return this.ocx.get_DataInLegendTable();
         }
         
         public virtual short get_DataSymbol() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataSymbol", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.get_DataSymbol()));
-            return retVal;
+            return this.ocx.get_DataSymbol();
         }
         
         public virtual float get_DataSymbolSize() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataSymbolSize", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_DataSymbolSize()));
-            return retVal;
+            return this.ocx.get_DataSymbolSize();
         }
         
         public virtual int get_DataSymbolColor() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataSymbolColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_DataSymbolColor()));
-            return retVal;
+            return this.ocx.get_DataSymbolColor();
         }
         
         public virtual int get_DataSymbolEdgeColor() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataSymbolEdgeColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_DataSymbolEdgeColor()));
-            return retVal;
+            return this.ocx.get_DataSymbolEdgeColor();
         }
         
         public virtual byte get_DataSymbolEdgeThickness() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataSymbolEdgeThickness", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            byte retVal =  ((byte)(this.ocx.get_DataSymbolEdgeThickness()));
-            return retVal;
+            return this.ocx.get_DataSymbolEdgeThickness();
         }
         
         public virtual short get_DataLineStyle() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataLineStyle", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.get_DataLineStyle()));
-            return retVal;
+            return this.ocx.get_DataLineStyle();
         }
         
         public virtual int get_DataLineColor() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataLineColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_DataLineColor()));
-            return retVal;
+            return this.ocx.get_DataLineColor();
         }
         
         public virtual byte get_DataLineThickness() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataLineThickness", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            byte retVal =  ((byte)(this.ocx.get_DataLineThickness()));
-            return retVal;
+            return this.ocx.get_DataLineThickness();
         }
         
         public virtual bool get_DataTransparent() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataTransparent", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_DataTransparent()));
-            return retVal;
+            return this.ocx.get_DataTransparent();
         }
         
         public virtual bool get_DataHide() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_DataHide", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_DataHide()));
-            return retVal;
+            return this.ocx.get_DataHide();
         }
         
         public virtual string get_MathFunc() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_MathFunc", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string retVal =  ((string)(this.ocx.get_MathFunc()));
-            return retVal;
+            return this.ocx.get_MathFunc();
         }
         
         public virtual int get_BorderTransparent() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BorderTransparent", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_BorderTransparent()));
-            return retVal;
+            return this.ocx.get_BorderTransparent();
         }
         
         public virtual int get_PlotAreaColor1() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PlotAreaColor1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_PlotAreaColor1()));
-            return retVal;
+            return this.ocx.get_PlotAreaColor1();
         }
         
         public virtual int get_PlotAreaColor2() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PlotAreaColor2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_PlotAreaColor2()));
-            return retVal;
+            return this.ocx.get_PlotAreaColor2();
         }
         
         public virtual short get_PlotAreaGradient() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PlotAreaGradient", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.get_PlotAreaGradient()));
-            return retVal;
+            return this.ocx.get_PlotAreaGradient();
         }
         
         public virtual float get_PlotAreaGShift() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PlotAreaGShift", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_PlotAreaGShift()));
-            return retVal;
+            return this.ocx.get_PlotAreaGShift();
         }
         
         public virtual float get_PlotAreaGStyle() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PlotAreaGStyle", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_PlotAreaGStyle()));
-            return retVal;
+            return this.ocx.get_PlotAreaGStyle();
         }
         
         public virtual int get_PlotAreaTransparent() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PlotAreaTransparent", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_PlotAreaTransparent()));
-            return retVal;
+            return this.ocx.get_PlotAreaTransparent();
         }
         
         public virtual int get_PageColor1() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PageColor1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_PageColor1()));
-            return retVal;
+            return this.ocx.get_PageColor1();
         }
         
         public virtual int get_PageColor2() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PageColor2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_PageColor2()));
-            return retVal;
+            return this.ocx.get_PageColor2();
         }
         
         public virtual short get_PageGradient() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PageGradient", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.get_PageGradient()));
-            return retVal;
+            return this.ocx.get_PageGradient();
         }
         
         public virtual float get_PageGShift() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PageGShift", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_PageGShift()));
-            return retVal;
+            return this.ocx.get_PageGShift();
         }
         
         public virtual float get_PageGStyle() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PageGStyle", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_PageGStyle()));
-            return retVal;
+            return this.ocx.get_PageGStyle();
         }
         
         public virtual int get_PageEdgeColor() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PageEdgeColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_PageEdgeColor()));
-            return retVal;
+            return this.ocx.get_PageEdgeColor();
         }
         
         public virtual short get_PageEdgeThickness() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PageEdgeThickness", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.get_PageEdgeThickness()));
-            return retVal;
+            return this.ocx.get_PageEdgeThickness();
         }
         
         public virtual bool get_GraphAllowZoom() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphAllowZoom", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_GraphAllowZoom()));
-            return retVal;
+            return this.ocx.get_GraphAllowZoom();
         }
         
         public virtual bool get_GraphShowXY() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphShowXY", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_GraphShowXY()));
-            return retVal;
+            return this.ocx.get_GraphShowXY();
         }
         
         public virtual bool get_GraphAllowDragging() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphAllowDragging", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_GraphAllowDragging()));
-            return retVal;
+            return this.ocx.get_GraphAllowDragging();
         }
         
         public virtual int get_GraphTitleColor() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphTitleColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_GraphTitleColor()));
-            return retVal;
+            return this.ocx.get_GraphTitleColor();
         }
         
         public virtual string get_GraphTitleFont() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphTitleFont", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string retVal =  ((string)(this.ocx.get_GraphTitleFont()));
-            return retVal;
+            return this.ocx.get_GraphTitleFont();
         }
         
         public virtual float get_GraphTitleVShift() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphTitleVShift", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_GraphTitleVShift()));
-            return retVal;
+            return this.ocx.get_GraphTitleVShift();
         }
         
         public virtual float get_GraphTitleHShift() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphTitleHShift", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_GraphTitleHShift()));
-            return retVal;
+            return this.ocx.get_GraphTitleHShift();
         }
         
         public virtual int get_BorderColor1() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BorderColor1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_BorderColor1()));
-            return retVal;
+            return this.ocx.get_BorderColor1();
         }
         
         public virtual int get_BorderColor2() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BorderColor2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_BorderColor2()));
-            return retVal;
+            return this.ocx.get_BorderColor2();
         }
         
         public virtual short get_BorderGradient() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BorderGradient", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.get_BorderGradient()));
-            return retVal;
+            return this.ocx.get_BorderGradient();
         }
         
         public virtual float get_BorderGShift() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BorderGShift", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_BorderGShift()));
-            return retVal;
+            return this.ocx.get_BorderGShift();
         }
         
         public virtual float get_BorderGStyle() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BorderGStyle", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_BorderGStyle()));
-            return retVal;
+            return this.ocx.get_BorderGStyle();
         }
         
         public virtual int get_BorderEdgeColor() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BorderEdgeColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_BorderEdgeColor()));
-            return retVal;
+            return this.ocx.get_BorderEdgeColor();
         }
         
         public virtual short get_BorderEdgeThickness() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_BorderEdgeThickness", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.get_BorderEdgeThickness()));
-            return retVal;
+            return this.ocx.get_BorderEdgeThickness();
         }
         
         public virtual int get_LegendFontColor() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendFontColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_LegendFontColor()));
-            return retVal;
+            return this.ocx.get_LegendFontColor();
         }
         
         public virtual string get_LegendFont() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendFont", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string retVal =  ((string)(this.ocx.get_LegendFont()));
-            return retVal;
+            return this.ocx.get_LegendFont();
         }
         
         public virtual int get_LegendTableColor1() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendTableColor1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_LegendTableColor1()));
-            return retVal;
+            return this.ocx.get_LegendTableColor1();
         }
         
         public virtual int get_LegendTableColor2() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendTableColor2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_LegendTableColor2()));
-            return retVal;
+            return this.ocx.get_LegendTableColor2();
         }
         
         public virtual short get_LegendGradient() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendGradient", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.get_LegendGradient()));
-            return retVal;
+            return this.ocx.get_LegendGradient();
         }
         
         public virtual float get_LegendGshift() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendGshift", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_LegendGshift()));
-            return retVal;
+            return this.ocx.get_LegendGshift();
         }
         
         public virtual float get_LegendGStyle() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendGStyle", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_LegendGStyle()));
-            return retVal;
+            return this.ocx.get_LegendGStyle();
         }
         
         public virtual int get_LegendEdgeColor() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendEdgeColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_LegendEdgeColor()));
-            return retVal;
+            return this.ocx.get_LegendEdgeColor();
         }
         
         public virtual int get_LegendEdgeThickness() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendEdgeThickness", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_LegendEdgeThickness()));
-            return retVal;
+            return this.ocx.get_LegendEdgeThickness();
         }
         
         public virtual int get_LegendTransparent() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendTransparent", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_LegendTransparent()));
-            return retVal;
+            return this.ocx.get_LegendTransparent();
         }
         
         public virtual float get_LegendTableLeft() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendTableLeft", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_LegendTableLeft()));
-            return retVal;
+            return this.ocx.get_LegendTableLeft();
         }
         
         public virtual float get_LegendTableTop() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendTableTop", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_LegendTableTop()));
-            return retVal;
+            return this.ocx.get_LegendTableTop();
         }
         
         public virtual bool get_GraphInclude() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphInclude", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_GraphInclude()));
-            return retVal;
+            return this.ocx.get_GraphInclude();
         }
         
         public virtual bool get_GraphShowTitle() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_GraphShowTitle", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_GraphShowTitle()));
-            return retVal;
+            return this.ocx.get_GraphShowTitle();
         }
         
         public virtual bool get_AxisHide() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisHide", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_AxisHide()));
-            return retVal;
+            return this.ocx.get_AxisHide();
         }
         
         public virtual double get_AxisValue1() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisValue1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            double retVal =  ((double)(this.ocx.get_AxisValue1()));
-            return retVal;
+            return this.ocx.get_AxisValue1();
         }
         
         public virtual double get_AxisValue2() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisValue2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            double retVal =  ((double)(this.ocx.get_AxisValue2()));
-            return retVal;
+            return this.ocx.get_AxisValue2();
         }
         
         public virtual byte get_AxisScale() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisScale", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            byte retVal =  ((byte)(this.ocx.get_AxisScale()));
-            return retVal;
+            return this.ocx.get_AxisScale();
         }
         
         public virtual bool get_AxisLog() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisLog", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_AxisLog()));
-            return retVal;
+            return this.ocx.get_AxisLog();
         }
         
         public virtual bool get_AxisReverse() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisReverse", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_AxisReverse()));
-            return retVal;
+            return this.ocx.get_AxisReverse();
         }
         
         public virtual string get_AxisTextLabels() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisTextLabels", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string retVal =  ((string)(this.ocx.get_AxisTextLabels()));
-            return retVal;
+            return this.ocx.get_AxisTextLabels();
         }
         
         public virtual short get_AxisMajorDivs() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisMajorDivs", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.get_AxisMajorDivs()));
-            return retVal;
+            return this.ocx.get_AxisMajorDivs();
         }
         
         public virtual short get_AxisMinorDivs() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisMinorDivs", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.get_AxisMinorDivs()));
-            return retVal;
+            return this.ocx.get_AxisMinorDivs();
         }
         
         public virtual short get_AxisDP() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisDP", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.get_AxisDP()));
-            return retVal;
+            return this.ocx.get_AxisDP();
         }
         
         public virtual bool get_LegendShow() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendShow", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_LegendShow()));
-            return retVal;
+            return this.ocx.get_LegendShow();
         }
         
         public virtual bool get_LegendInFront() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendInFront", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_LegendInFront()));
-            return retVal;
+            return this.ocx.get_LegendInFront();
         }
         
         public virtual bool get_LegendDragging() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_LegendDragging", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_LegendDragging()));
-            return retVal;
+            return this.ocx.get_LegendDragging();
         }
         
         public virtual bool get_ShowDataID() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_ShowDataID", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_ShowDataID()));
-            return retVal;
+            return this.ocx.get_ShowDataID();
         }
         
         public virtual int get_AxisMajGridColor() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisMajGridColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_AxisMajGridColor()));
-            return retVal;
+            return this.ocx.get_AxisMajGridColor();
         }
         
         public virtual int get_AxisMinGridColor() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisMinGridColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_AxisMinGridColor()));
-            return retVal;
+            return this.ocx.get_AxisMinGridColor();
         }
         
         public virtual int get_AxisColor() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_AxisColor()));
-            return retVal;
+            return this.ocx.get_AxisColor();
         }
         
         public virtual byte get_AxisThickness() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisThickness", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            byte retVal =  ((byte)(this.ocx.get_AxisThickness()));
-            return retVal;
+            return this.ocx.get_AxisThickness();
         }
         
         public virtual string get_AxisLabelFont() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisLabelFont", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string retVal =  ((string)(this.ocx.get_AxisLabelFont()));
-            return retVal;
+            return this.ocx.get_AxisLabelFont();
         }
         
         public virtual int get_AxisLabelColor() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisLabelColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_AxisLabelColor()));
-            return retVal;
+            return this.ocx.get_AxisLabelColor();
         }
         
         public virtual short get_AxisLabelsHoriz() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisLabelsHoriz", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.get_AxisLabelsHoriz()));
-            return retVal;
+            return this.ocx.get_AxisLabelsHoriz();
         }
         
         public virtual float get_AxisLabelShift() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisLabelShift", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_AxisLabelShift()));
-            return retVal;
+            return this.ocx.get_AxisLabelShift();
         }
         
         public virtual bool get_AxisShowLabels() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisShowLabels", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_AxisShowLabels()));
-            return retVal;
+            return this.ocx.get_AxisShowLabels();
         }
         
         public virtual string get_AxisTitleFont() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisTitleFont", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string retVal =  ((string)(this.ocx.get_AxisTitleFont()));
-            return retVal;
+            return this.ocx.get_AxisTitleFont();
         }
         
         public virtual int get_AxisTitleColor() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisTitleColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal =  ((int)(this.ocx.get_AxisTitleColor()));
-            return retVal;
+            return this.ocx.get_AxisTitleColor();
         }
         
         public virtual float get_AxisTitleShift() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisTitleShift", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_AxisTitleShift()));
-            return retVal;
+            return this.ocx.get_AxisTitleShift();
         }
         
         public virtual bool get_AxisShowTitle() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisShowTitle", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_AxisShowTitle()));
-            return retVal;
+            return this.ocx.get_AxisShowTitle();
         }
         
         public virtual bool get_AxisFarSide() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisFarSide", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_AxisFarSide()));
-            return retVal;
+            return this.ocx.get_AxisFarSide();
         }
         
         /// <summary>
@@ -1625,16 +1504,14 @@ namespace AxecGraphOcx {
             System.Reflection.MethodInfo method = typeof(ecGraphOcx._ecGraph).GetMethod("SelectXaxis");
             // Invoke returns the COM result as object. The cast to short throws if the control
             // returns another type.
-            short retVal =  ((short)(method.Invoke(this.ocx, paramsArray)));
-            return retVal;
+            return ((short)(method.Invoke(this.ocx, paramsArray)));
         }
         
         public virtual short SelectXaxis(ref short index) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SelectXaxis", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.SelectXaxis(ref index)));
-            return retVal;
+            return this.ocx.SelectXaxis(ref index);
         }
         
         /// <summary>
@@ -1647,24 +1524,21 @@ namespace AxecGraphOcx {
             object[] paramsArray = new object[] {
                     ((short)(1))};
             System.Reflection.MethodInfo method = typeof(ecGraphOcx._ecGraph).GetMethod("SelectYaxis");
-            short retVal =  ((short)(method.Invoke(this.ocx, paramsArray)));
-            return retVal;
+            return ((short)(method.Invoke(this.ocx, paramsArray)));
         }
         
         public virtual short SelectYaxis(ref short index) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SelectYaxis", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.SelectYaxis(ref index)));
-            return retVal;
+            return this.ocx.SelectYaxis(ref index);
         }
         
         public virtual short SetSelectedAxis(ref short axisIndex) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetSelectedAxis", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.SetSelectedAxis(ref axisIndex)));
-            return retVal;
+            return this.ocx.SetSelectedAxis(ref axisIndex);
         }
         
         /// <summary>
@@ -1674,16 +1548,14 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetSelectedAxisIndex", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal =  ((short)(this.ocx.GetSelectedAxisIndex(ref xY)));
-            return retVal;
+            return this.ocx.GetSelectedAxisIndex(ref xY);
         }
         
         public virtual string GraphTitle() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GraphTitle", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string retVal =  ((string)(this.ocx.GraphTitle()));
-            return retVal;
+            return this.ocx.GraphTitle();
         }
         
         public virtual void GetAxisNames(ref System.Array axisNames, ref short numAxes) {
@@ -1707,64 +1579,56 @@ namespace AxecGraphOcx {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisTitle", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            object retVal =  ((object)(this.ocx.get_AxisTitle()));
-            return retVal;
+            return this.ocx.get_AxisTitle();
         }
         
         public virtual bool get_AxisGridMajor() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisGridMajor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_AxisGridMajor()));
-            return retVal;
+            return this.ocx.get_AxisGridMajor();
         }
         
         public virtual bool get_AxisGridMinor() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisGridMinor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_AxisGridMinor()));
-            return retVal;
+            return this.ocx.get_AxisGridMinor();
         }
         
         public virtual float get_AxisTickLength() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisTickLength", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float retVal =  ((float)(this.ocx.get_AxisTickLength()));
-            return retVal;
+            return this.ocx.get_AxisTickLength();
         }
         
         public virtual bool get_AxisTicksBothEnds() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisTicksBothEnds", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_AxisTicksBothEnds()));
-            return retVal;
+            return this.ocx.get_AxisTicksBothEnds();
         }
         
         public virtual bool get_AxisTicksInside() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisTicksInside", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_AxisTicksInside()));
-            return retVal;
+            return this.ocx.get_AxisTicksInside();
         }
         
         public virtual bool get_AxisTicksOutside() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisTicksOutside", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool retVal =  ((bool)(this.ocx.get_AxisTicksOutside()));
-            return retVal;
+            return this.ocx.get_AxisTicksOutside();
         }
         
         public virtual byte get_AxisTickThickness() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_AxisTickThickness", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            byte retVal =  ((byte)(this.ocx.get_AxisTickThickness()));
-            return retVal;
+            return this.ocx.get_AxisTickThickness();
         }
         
         /// <summary>
