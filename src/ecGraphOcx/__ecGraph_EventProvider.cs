@@ -44,9 +44,9 @@ namespace ecGraphOcx
                         int helperCount = this.m_aEventSinkHelpers.Count;
                         for (int helperIndex = 0; (helperIndex < helperCount); helperIndex++)
                         {
-                            __ecGraph_SinkHelper tmp;
-                            tmp = ((__ecGraph_SinkHelper)(this.m_aEventSinkHelpers[helperIndex]));
-                            this.m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
+                            __ecGraph_SinkHelper sink;
+                            sink = ((__ecGraph_SinkHelper)(this.m_aEventSinkHelpers[helperIndex]));
+                            this.m_ConnectionPoint.Unadvise(sink.m_dwCookie);
                         }
                         System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                         this.m_ConnectionPoint = null;

@@ -199,7 +199,7 @@ namespace ecGraphOcx
         
         public void add_Click(__ecGraph_ClickEventHandler eventHandler)
         {
-            __ecGraph_SinkHelper tmp;
+            __ecGraph_SinkHelper sink;
             // The lock covers the lazy Init, the sink list and the connection point, which all
             // add_ and remove_ methods share.
             lock (this)
@@ -211,17 +211,17 @@ namespace ecGraphOcx
                 // Each subscription gets its own sink and its own advise connection. A sink
                 // carries one delegate, and its other event methods fall through their null
                 // checks.
-                tmp = new __ecGraph_SinkHelper();
+                sink = new __ecGraph_SinkHelper();
                 int cookie = 0;
                 // Advise registers this sink with the control. The returned cookie is the only
                 // handle Unadvise accepts, so it is stored on the sink. If Advise throws, the sink
                 // is never added to the list.
-                this.m_ConnectionPoint.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
+                this.m_ConnectionPoint.Advise(sink, out cookie);
+                sink.m_dwCookie = cookie;
                 // The delegate is set after Advise, so an event raised in between reaches a sink
                 // whose delegate is still null and is dropped.
-                tmp.m_ClickDelegate = eventHandler;
-                this.m_aEventSinkHelpers.Add(tmp);
+                sink.m_ClickDelegate = eventHandler;
+                this.m_aEventSinkHelpers.Add(sink);
             }
         }
         
@@ -236,17 +236,17 @@ namespace ecGraphOcx
                     int helperCount = this.m_aEventSinkHelpers.Count;
                     for (int helperIndex = 0; (helperIndex < helperCount); helperIndex++)
                     {
-                        __ecGraph_SinkHelper tmp;
-                        tmp = ((__ecGraph_SinkHelper)(this.m_aEventSinkHelpers[helperIndex]));
+                        __ecGraph_SinkHelper sink;
+                        sink = ((__ecGraph_SinkHelper)(this.m_aEventSinkHelpers[helperIndex]));
                         // Delegate.Equals compares target object and method, so a newly created
                         // delegate for the same handler still finds its sink.
                         if ((
-                                    (tmp.m_ClickDelegate != null) 
-                                    && tmp.m_ClickDelegate.Equals(eventHandler)))
+                                    (sink.m_ClickDelegate != null) 
+                                    && sink.m_ClickDelegate.Equals(eventHandler)))
                         {
                             // The sink leaves the list before Unadvise is called with its cookie.
                             this.m_aEventSinkHelpers.RemoveAt(helperIndex);
-                            this.m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
+                            this.m_ConnectionPoint.Unadvise(sink.m_dwCookie);
                             if ((helperCount == 1))
                             {
                                 // When helperCount was 1, the sink just removed was the only one,
@@ -272,19 +272,19 @@ namespace ecGraphOcx
         /// </summary>
         public void add_DblClick(__ecGraph_DblClickEventHandler eventHandler)
         {
-            __ecGraph_SinkHelper tmp;
+            __ecGraph_SinkHelper sink;
             lock (this)
             {
                 if ((this.m_ConnectionPoint == null))
                 {
                     this.Init();
                 }
-                tmp = new __ecGraph_SinkHelper();
+                sink = new __ecGraph_SinkHelper();
                 int cookie = 0;
-                this.m_ConnectionPoint.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_DblClickDelegate = eventHandler;
-                this.m_aEventSinkHelpers.Add(tmp);
+                this.m_ConnectionPoint.Advise(sink, out cookie);
+                sink.m_dwCookie = cookie;
+                sink.m_DblClickDelegate = eventHandler;
+                this.m_aEventSinkHelpers.Add(sink);
             }
         }
         
@@ -301,14 +301,14 @@ namespace ecGraphOcx
                     int helperCount = this.m_aEventSinkHelpers.Count;
                     for (int helperIndex = 0; (helperIndex < helperCount); helperIndex++)
                     {
-                        __ecGraph_SinkHelper tmp;
-                        tmp = ((__ecGraph_SinkHelper)(this.m_aEventSinkHelpers[helperIndex]));
+                        __ecGraph_SinkHelper sink;
+                        sink = ((__ecGraph_SinkHelper)(this.m_aEventSinkHelpers[helperIndex]));
                         if ((
-                                    (tmp.m_DblClickDelegate != null) 
-                                    && tmp.m_DblClickDelegate.Equals(eventHandler)))
+                                    (sink.m_DblClickDelegate != null) 
+                                    && sink.m_DblClickDelegate.Equals(eventHandler)))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(helperIndex);
-                            this.m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
+                            this.m_ConnectionPoint.Unadvise(sink.m_dwCookie);
                             if ((helperCount == 1))
                             {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -328,19 +328,19 @@ namespace ecGraphOcx
         /// </summary>
         public void add_MouseMove(__ecGraph_MouseMoveEventHandler eventHandler)
         {
-            __ecGraph_SinkHelper tmp;
+            __ecGraph_SinkHelper sink;
             lock (this)
             {
                 if ((this.m_ConnectionPoint == null))
                 {
                     this.Init();
                 }
-                tmp = new __ecGraph_SinkHelper();
+                sink = new __ecGraph_SinkHelper();
                 int cookie = 0;
-                this.m_ConnectionPoint.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_MouseMoveDelegate = eventHandler;
-                this.m_aEventSinkHelpers.Add(tmp);
+                this.m_ConnectionPoint.Advise(sink, out cookie);
+                sink.m_dwCookie = cookie;
+                sink.m_MouseMoveDelegate = eventHandler;
+                this.m_aEventSinkHelpers.Add(sink);
             }
         }
         
@@ -356,14 +356,14 @@ namespace ecGraphOcx
                     int helperCount = this.m_aEventSinkHelpers.Count;
                     for (int helperIndex = 0; (helperIndex < helperCount); helperIndex++)
                     {
-                        __ecGraph_SinkHelper tmp;
-                        tmp = ((__ecGraph_SinkHelper)(this.m_aEventSinkHelpers[helperIndex]));
+                        __ecGraph_SinkHelper sink;
+                        sink = ((__ecGraph_SinkHelper)(this.m_aEventSinkHelpers[helperIndex]));
                         if ((
-                                    (tmp.m_MouseMoveDelegate != null) 
-                                    && tmp.m_MouseMoveDelegate.Equals(eventHandler)))
+                                    (sink.m_MouseMoveDelegate != null) 
+                                    && sink.m_MouseMoveDelegate.Equals(eventHandler)))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(helperIndex);
-                            this.m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
+                            this.m_ConnectionPoint.Unadvise(sink.m_dwCookie);
                             if ((helperCount == 1))
                             {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -382,19 +382,19 @@ namespace ecGraphOcx
         /// </summary>
         public void add_KeyPress(__ecGraph_KeyPressEventHandler eventHandler)
         {
-            __ecGraph_SinkHelper tmp;
+            __ecGraph_SinkHelper sink;
             lock (this)
             {
                 if ((this.m_ConnectionPoint == null))
                 {
                     this.Init();
                 }
-                tmp = new __ecGraph_SinkHelper();
+                sink = new __ecGraph_SinkHelper();
                 int cookie = 0;
-                this.m_ConnectionPoint.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_KeyPressDelegate = eventHandler;
-                this.m_aEventSinkHelpers.Add(tmp);
+                this.m_ConnectionPoint.Advise(sink, out cookie);
+                sink.m_dwCookie = cookie;
+                sink.m_KeyPressDelegate = eventHandler;
+                this.m_aEventSinkHelpers.Add(sink);
             }
         }
         
@@ -410,14 +410,14 @@ namespace ecGraphOcx
                     int helperCount = this.m_aEventSinkHelpers.Count;
                     for (int helperIndex = 0; (helperIndex < helperCount); helperIndex++)
                     {
-                        __ecGraph_SinkHelper tmp;
-                        tmp = ((__ecGraph_SinkHelper)(this.m_aEventSinkHelpers[helperIndex]));
+                        __ecGraph_SinkHelper sink;
+                        sink = ((__ecGraph_SinkHelper)(this.m_aEventSinkHelpers[helperIndex]));
                         if ((
-                                    (tmp.m_KeyPressDelegate != null) 
-                                    && tmp.m_KeyPressDelegate.Equals(eventHandler)))
+                                    (sink.m_KeyPressDelegate != null) 
+                                    && sink.m_KeyPressDelegate.Equals(eventHandler)))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(helperIndex);
-                            this.m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
+                            this.m_ConnectionPoint.Unadvise(sink.m_dwCookie);
                             if ((helperCount == 1))
                             {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -437,19 +437,19 @@ namespace ecGraphOcx
         /// </summary>
         public void add_NewGraphInFront(__ecGraph_NewGraphInFrontEventHandler eventHandler)
         {
-            __ecGraph_SinkHelper tmp;
+            __ecGraph_SinkHelper sink;
             lock (this)
             {
                 if ((this.m_ConnectionPoint == null))
                 {
                     this.Init();
                 }
-                tmp = new __ecGraph_SinkHelper();
+                sink = new __ecGraph_SinkHelper();
                 int cookie = 0;
-                this.m_ConnectionPoint.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_NewGraphInFrontDelegate = eventHandler;
-                this.m_aEventSinkHelpers.Add(tmp);
+                this.m_ConnectionPoint.Advise(sink, out cookie);
+                sink.m_dwCookie = cookie;
+                sink.m_NewGraphInFrontDelegate = eventHandler;
+                this.m_aEventSinkHelpers.Add(sink);
             }
         }
         
@@ -465,14 +465,14 @@ namespace ecGraphOcx
                     int helperCount = this.m_aEventSinkHelpers.Count;
                     for (int helperIndex = 0; (helperIndex < helperCount); helperIndex++)
                     {
-                        __ecGraph_SinkHelper tmp;
-                        tmp = ((__ecGraph_SinkHelper)(this.m_aEventSinkHelpers[helperIndex]));
+                        __ecGraph_SinkHelper sink;
+                        sink = ((__ecGraph_SinkHelper)(this.m_aEventSinkHelpers[helperIndex]));
                         if ((
-                                    (tmp.m_NewGraphInFrontDelegate != null) 
-                                    && tmp.m_NewGraphInFrontDelegate.Equals(eventHandler)))
+                                    (sink.m_NewGraphInFrontDelegate != null) 
+                                    && sink.m_NewGraphInFrontDelegate.Equals(eventHandler)))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(helperIndex);
-                            this.m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
+                            this.m_ConnectionPoint.Unadvise(sink.m_dwCookie);
                             if ((helperCount == 1))
                             {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -491,19 +491,19 @@ namespace ecGraphOcx
         /// </summary>
         public void add_GraphScaleChanged(__ecGraph_GraphScaleChangedEventHandler eventHandler)
         {
-            __ecGraph_SinkHelper tmp;
+            __ecGraph_SinkHelper sink;
             lock (this)
             {
                 if ((this.m_ConnectionPoint == null))
                 {
                     this.Init();
                 }
-                tmp = new __ecGraph_SinkHelper();
+                sink = new __ecGraph_SinkHelper();
                 int cookie = 0;
-                this.m_ConnectionPoint.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_GraphScaleChangedDelegate = eventHandler;
-                this.m_aEventSinkHelpers.Add(tmp);
+                this.m_ConnectionPoint.Advise(sink, out cookie);
+                sink.m_dwCookie = cookie;
+                sink.m_GraphScaleChangedDelegate = eventHandler;
+                this.m_aEventSinkHelpers.Add(sink);
             }
         }
         
@@ -519,14 +519,14 @@ namespace ecGraphOcx
                     int helperCount = this.m_aEventSinkHelpers.Count;
                     for (int helperIndex = 0; (helperIndex < helperCount); helperIndex++)
                     {
-                        __ecGraph_SinkHelper tmp;
-                        tmp = ((__ecGraph_SinkHelper)(this.m_aEventSinkHelpers[helperIndex]));
+                        __ecGraph_SinkHelper sink;
+                        sink = ((__ecGraph_SinkHelper)(this.m_aEventSinkHelpers[helperIndex]));
                         if ((
-                                    (tmp.m_GraphScaleChangedDelegate != null) 
-                                    && tmp.m_GraphScaleChangedDelegate.Equals(eventHandler)))
+                                    (sink.m_GraphScaleChangedDelegate != null) 
+                                    && sink.m_GraphScaleChangedDelegate.Equals(eventHandler)))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(helperIndex);
-                            this.m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
+                            this.m_ConnectionPoint.Unadvise(sink.m_dwCookie);
                             if ((helperCount == 1))
                             {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -545,19 +545,19 @@ namespace ecGraphOcx
         /// </summary>
         public void add_GraphPositionChanged(__ecGraph_GraphPositionChangedEventHandler eventHandler)
         {
-            __ecGraph_SinkHelper tmp;
+            __ecGraph_SinkHelper sink;
             lock (this)
             {
                 if ((this.m_ConnectionPoint == null))
                 {
                     this.Init();
                 }
-                tmp = new __ecGraph_SinkHelper();
+                sink = new __ecGraph_SinkHelper();
                 int cookie = 0;
-                this.m_ConnectionPoint.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_GraphPositionChangedDelegate = eventHandler;
-                this.m_aEventSinkHelpers.Add(tmp);
+                this.m_ConnectionPoint.Advise(sink, out cookie);
+                sink.m_dwCookie = cookie;
+                sink.m_GraphPositionChangedDelegate = eventHandler;
+                this.m_aEventSinkHelpers.Add(sink);
             }
         }
         
@@ -573,14 +573,14 @@ namespace ecGraphOcx
                     int helperCount = this.m_aEventSinkHelpers.Count;
                     for (int helperIndex = 0; (helperIndex < helperCount); helperIndex++)
                     {
-                        __ecGraph_SinkHelper tmp;
-                        tmp = ((__ecGraph_SinkHelper)(this.m_aEventSinkHelpers[helperIndex]));
+                        __ecGraph_SinkHelper sink;
+                        sink = ((__ecGraph_SinkHelper)(this.m_aEventSinkHelpers[helperIndex]));
                         if ((
-                                    (tmp.m_GraphPositionChangedDelegate != null) 
-                                    && tmp.m_GraphPositionChangedDelegate.Equals(eventHandler)))
+                                    (sink.m_GraphPositionChangedDelegate != null) 
+                                    && sink.m_GraphPositionChangedDelegate.Equals(eventHandler)))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(helperIndex);
-                            this.m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
+                            this.m_ConnectionPoint.Unadvise(sink.m_dwCookie);
                             if ((helperCount == 1))
                             {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -599,19 +599,19 @@ namespace ecGraphOcx
         /// </summary>
         public void add_LegendPositionChanged(__ecGraph_LegendPositionChangedEventHandler eventHandler)
         {
-            __ecGraph_SinkHelper tmp;
+            __ecGraph_SinkHelper sink;
             lock (this)
             {
                 if ((this.m_ConnectionPoint == null))
                 {
                     this.Init();
                 }
-                tmp = new __ecGraph_SinkHelper();
+                sink = new __ecGraph_SinkHelper();
                 int cookie = 0;
-                this.m_ConnectionPoint.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_LegendPositionChangedDelegate = eventHandler;
-                this.m_aEventSinkHelpers.Add(tmp);
+                this.m_ConnectionPoint.Advise(sink, out cookie);
+                sink.m_dwCookie = cookie;
+                sink.m_LegendPositionChangedDelegate = eventHandler;
+                this.m_aEventSinkHelpers.Add(sink);
             }
         }
         
@@ -627,14 +627,14 @@ namespace ecGraphOcx
                     int helperCount = this.m_aEventSinkHelpers.Count;
                     for (int helperIndex = 0; (helperIndex < helperCount); helperIndex++)
                     {
-                        __ecGraph_SinkHelper tmp;
-                        tmp = ((__ecGraph_SinkHelper)(this.m_aEventSinkHelpers[helperIndex]));
+                        __ecGraph_SinkHelper sink;
+                        sink = ((__ecGraph_SinkHelper)(this.m_aEventSinkHelpers[helperIndex]));
                         if ((
-                                    (tmp.m_LegendPositionChangedDelegate != null) 
-                                    && tmp.m_LegendPositionChangedDelegate.Equals(eventHandler)))
+                                    (sink.m_LegendPositionChangedDelegate != null) 
+                                    && sink.m_LegendPositionChangedDelegate.Equals(eventHandler)))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(helperIndex);
-                            this.m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
+                            this.m_ConnectionPoint.Unadvise(sink.m_dwCookie);
                             if ((helperCount == 1))
                             {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -653,19 +653,19 @@ namespace ecGraphOcx
         /// </summary>
         public void add_ErrorMsg(__ecGraph_ErrorMsgEventHandler eventHandler)
         {
-            __ecGraph_SinkHelper tmp;
+            __ecGraph_SinkHelper sink;
             lock (this)
             {
                 if ((this.m_ConnectionPoint == null))
                 {
                     this.Init();
                 }
-                tmp = new __ecGraph_SinkHelper();
+                sink = new __ecGraph_SinkHelper();
                 int cookie = 0;
-                this.m_ConnectionPoint.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_ErrorMsgDelegate = eventHandler;
-                this.m_aEventSinkHelpers.Add(tmp);
+                this.m_ConnectionPoint.Advise(sink, out cookie);
+                sink.m_dwCookie = cookie;
+                sink.m_ErrorMsgDelegate = eventHandler;
+                this.m_aEventSinkHelpers.Add(sink);
             }
         }
         
@@ -682,14 +682,14 @@ namespace ecGraphOcx
                     int helperCount = this.m_aEventSinkHelpers.Count;
                     for (int helperIndex = 0; (helperIndex < helperCount); helperIndex++)
                     {
-                        __ecGraph_SinkHelper tmp;
-                        tmp = ((__ecGraph_SinkHelper)(this.m_aEventSinkHelpers[helperIndex]));
+                        __ecGraph_SinkHelper sink;
+                        sink = ((__ecGraph_SinkHelper)(this.m_aEventSinkHelpers[helperIndex]));
                         if ((
-                                    (tmp.m_ErrorMsgDelegate != null) 
-                                    && tmp.m_ErrorMsgDelegate.Equals(eventHandler)))
+                                    (sink.m_ErrorMsgDelegate != null) 
+                                    && sink.m_ErrorMsgDelegate.Equals(eventHandler)))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(helperIndex);
-                            this.m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
+                            this.m_ConnectionPoint.Unadvise(sink.m_dwCookie);
                             if ((helperCount == 1))
                             {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
